@@ -13,3 +13,22 @@ Public Class StartTests
              End Sub)
     End Sub
 End Class
+
+Public Class OpenFolderTests
+    <Fact>
+    Public Sub Verify_RefusesMissingOrForeignFiles_AndOffersToMakeReadOnlyWritable()
+        OnUi(Sub()
+                 Assert.False(xF.Verify_GTA_Installation(Path.GetTempPath))
+                 Assert.False(xF.Verify_GTA_Installation(MakeGame("not a handling line")))
+                 Dim game As String = MakeGame(III_Line)
+                 Dim cfg As New FileInfo(Path.Combine(game, "data", "handling.cfg"))
+                 cfg.IsReadOnly = True
+                 Answer("No")
+                 Assert.False(xF.Verify_GTA_Installation(game))
+                 Answer("Yes")
+                 Assert.True(xF.Verify_GTA_Installation(game))
+                 cfg.Refresh()
+                 Assert.False(cfg.IsReadOnly)
+             End Sub)
+    End Sub
+End Class
