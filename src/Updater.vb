@@ -57,7 +57,8 @@ Public Class Updater
                     dlgSave.Filter = "Zip File (*.zip)|*.zip"
                     If dlgSave.ShowDialog = DialogResult.OK Then
                         strUpdateSaveFile = dlgSave.FileName
-                        My.Computer.Network.DownloadFile(strUpdateURL, dlgSave.FileName, "", "", True, 30000, True)
+                        ' No progress dialog (showUI): Mono's throws a NullReferenceException when created.
+                        My.Computer.Network.DownloadFile(strUpdateURL, dlgSave.FileName, "", "", False, 30000, True)
                         MsgBox(My.Application.Info.Title & " v" & strUpdateVersion & " was saved to the following location:" & vbNewLine & strUpdateSaveFile, MsgBoxStyle.Information)
                     End If
                 Catch ex As Exception
