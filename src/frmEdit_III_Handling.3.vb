@@ -236,7 +236,7 @@ Err_Handler:
                 End Select
                 Continue For
             End If
-            cItem.SubItems(strFieldName).Text = xF.Parse_III_VehicleOther(strFieldName, Me.Controls.Find(strFieldName, True)(0).Text)
+            cItem.SubItems(strFieldName).Text = xF.Parse_III_VehicleOther(strFieldName, xF.Parse_III_VehicleOther(strFieldName, Me.Controls.Find(strFieldName, True)(0).Text))
         Next
         Exit Sub
 Err_Handler:

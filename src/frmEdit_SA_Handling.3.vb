@@ -248,7 +248,7 @@ ErrTrap:
                         Current.SubItems.Item(ColumnName).Text = "Yes"
                 End Select
             Else
-                Current.SubItems.Item(ColumnName).Text = CStr(xF.Parse_SA_VehicleOther(ColumnName, Me.Controls.Find(ColumnName, True)(0).Text))
+                Current.SubItems.Item(ColumnName).Text = CStr(xF.Parse_SA_VehicleOther(ColumnName, xF.Parse_SA_VehicleOther(ColumnName, Me.Controls.Find(ColumnName, True)(0).Text)))
             End If
         Next
 

@@ -265,7 +265,7 @@ Error_Handler:
                     End Select
                 Case Else
                     c = Controls.Find(f, True)(0)
-                    LVI.SubItems(f).Text = xF.Parse_VC_VehicleOther(f, c.Text)
+                    LVI.SubItems(f).Text = xF.Parse_VC_VehicleOther(f, xF.Parse_VC_VehicleOther(f, c.Text))
             End Select
 
         Next
