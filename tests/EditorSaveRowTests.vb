@@ -2,19 +2,24 @@ Imports GTA_Setting_Manager.My
 
 Public Class EditorSaveRowTests
     <Theory>
-    <InlineData(III_Line)>
-    <InlineData(VC_Line)>
-    Public Sub Save_LeavesTheRowAsTheListShowsIt(ByVal line As String)
+    <InlineData("III", III_Line)>
+    <InlineData("VC", VC_Line)>
+    <InlineData("SA", SATests.SA_Line)>
+    Public Sub Save_LeavesTheRowAsTheListShowsIt(ByVal edition As String, ByVal line As String)
         OnUi(Sub()
                  Answer("OK")
                  Dim main As frmMain = StartProgram(MakeGame(line))
-                 Dim isIII As Boolean = main.tsbMode.Text = "GTA III"
-                 Dim save As ToolStripItem = If(isIII, MyProject.Forms.frmEdit_III_Handling.tsbSave, MyProject.Forms.frmEdit_VC_Handling.tsbSave)
+                 Dim f As MyProject.MyForms = MyProject.Forms
+                 Dim save As ToolStripItem = If(edition = "III", f.frmEdit_III_Handling.tsbSave, If(edition = "VC", f.frmEdit_VC_Handling.tsbSave, f.frmEdit_SA_Handling.tsbSave))
                  AddHandler save.Owner.FindForm.Shown, Sub() save.PerformClick()
                  main.lstVehicleData.Items(0).Selected = True
                  main.tsbEdit.PerformClick()
                  Dim saved As String() = RowTexts(main.lstVehicleData)
-                 If isIII Then xF.List_IIIData(main.lstVehicleData) Else xF.List_VCData(main.lstVehicleData)
+                 Select Case edition
+                     Case "III" : xF.List_IIIData(main.lstVehicleData)
+                     Case "VC" : xF.List_VCData(main.lstVehicleData)
+                     Case "SA" : xF.List_SAData(main.lstVehicleData)
+                 End Select
                  Assert.Equal(RowTexts(main.lstVehicleData), saved)
              End Sub)
     End Sub

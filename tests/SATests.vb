@@ -1,7 +1,7 @@
 Imports GTA_Setting_Manager.My
 
 Public Class SATests
-    Private Const SA_Line As String = "LANDSTAL 1700.0 5008.3 2.5 0.0 0.0 -0.3 85 0.75 0.85 0.5 5 160.0 25.0 20.0 4 D 6.2 0.6 0 35.0 2.4 0.08 0.0 0.28 -0.14 0.5 0.25 0.27 0.23 25000 20 500002 0 1 1"
+    Friend Const SA_Line As String = "LANDSTAL 1700.0 5008.3 2.5 0.0 0.0 -0.3 85 0.75 0.85 0.5 5 160.0 25.0 20.0 4 D 6.2 0.6 0 35.0 2.4 0.08 0.0 0.28 -0.14 0.5 0.25 0.27 0.23 25000 20 500002 0 1 1"
 
     ''' <summary>A game whose handling.cfg holds comments, LANDSTAL, BUFFALO and a section after the marker.</summary>
     Private Function MakeSAGame() As String
