@@ -266,6 +266,7 @@ Partial Class frmMain
         Me.txtFind.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtFind.Name = "txtFind"
         Me.txtFind.Size = New System.Drawing.Size(150, 33)
+        Me.txtFind.TextBox.MinimumSize = New System.Drawing.Size(150, 0)
         '
         'tsbSearch
         '
