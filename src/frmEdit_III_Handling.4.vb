@@ -194,9 +194,9 @@ Partial Public Class frmEdit_III_Handling
                 .Visible = True
                 .Update()
 
-                ' Expands from 0 to 200 in 4 px steps, 50 repaints. The end height must stay a
-                ' multiple of 4.
-                Do Until .Height = 200
+                ' Expands from 0 to 200 in 4 px steps, 50 repaints. A shown panel reports at least 1
+                ' under Mono, so the loop stops at 200 or just past it.
+                Do Until .Height >= 200
                     .Height += 4
                     Me.Update()
                 Loop
@@ -285,7 +285,7 @@ Partial Public Class frmEdit_III_Handling
 
                     ' Grows 0 to 170 in 2 px steps (85 steps), then snaps to 172, the exact height
                     ' the collapse code checks for.
-                    Do Until .Height = 170
+                    Do Until .Height >= 170
                         .Height += 2
                         .Update()
                     Loop
@@ -371,7 +371,7 @@ Partial Public Class frmEdit_III_Handling
                     .Visible = True
                     .Update()
 
-                    Do Until .Height = 170
+                    Do Until .Height >= 170
                         .Height += 2
                         .Update()
                     Loop

@@ -226,7 +226,7 @@ error_handler:
                     .Height = 0
                     .Visible = True
                     .Update()
-                    Do Until .Height = 200
+                    Do Until .Height >= 200
                         .Height += 4
                         Me.Update()
                     Loop
@@ -277,7 +277,7 @@ error_handler:
                     If .Height = 0 Then
                         .Visible = True
                         .Update()
-                        Do Until .Height = 170
+                        Do Until .Height >= 170
                             .Height += 2
                             .Update()
                         Loop
@@ -329,7 +329,7 @@ error_handler:
                     If .Height = 0 Then
                         .Visible = True
                         .Update()
-                        Do Until .Height = 170
+                        Do Until .Height >= 170
                             .Height += 2
                             .Update()
                         Loop

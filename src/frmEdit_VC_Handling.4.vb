@@ -148,7 +148,7 @@ Partial Public Class frmEdit_VC_Handling
                     .Height = 0
                     .Visible = True
                     .Update()
-                    While .Height <> 200
+                    While .Height < 200
                         .Height += 4
                         Me.Update()
                     End While
@@ -218,7 +218,7 @@ Partial Public Class frmEdit_VC_Handling
                     If .Height = 0 Then
                         .Visible = True
                         .Update()
-                        While .Height <> 170
+                        While .Height < 170
                             .Height += 2
                             .Update()
                         End While
@@ -297,7 +297,7 @@ Partial Public Class frmEdit_VC_Handling
                     If .Height = 0 Then
                         .Visible = True
                         .Update()
-                        While .Height <> 170
+                        While .Height < 170
                             .Height += 2
                             .Update()
                         End While
