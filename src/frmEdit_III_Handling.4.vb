@@ -279,7 +279,7 @@ Partial Public Class frmEdit_III_Handling
 
 
             With Panel_Settings_Save
-                If .Height = 0 Then
+                If Not .Visible Then
                     .Visible = True
                     .Update()
 
@@ -367,7 +367,7 @@ Partial Public Class frmEdit_III_Handling
             Me.Update()
 
             With Panel_Settings_Save
-                If .Height = 0 Then
+                If Not .Visible Then
                     .Visible = True
                     .Update()
 

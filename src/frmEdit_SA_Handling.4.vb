@@ -274,7 +274,7 @@ error_handler:
                 With Panel_Settings_Save
                     ' The panel is expanded only from fully collapsed. It grows to 170 in steps of
                     ' 2 and is then set to 172, the height the collapse code checks for.
-                    If .Height = 0 Then
+                    If Not .Visible Then
                         .Visible = True
                         .Update()
                         Do Until .Height >= 170
@@ -326,7 +326,7 @@ error_handler:
                 btnSaveSettings.Text = " Replace" : btnSaveSettings.Image = My.Resources.Settings_Replace_16
                 Me.Update()
                 With Panel_Settings_Save
-                    If .Height = 0 Then
+                    If Not .Visible Then
                         .Visible = True
                         .Update()
                         Do Until .Height >= 170

@@ -215,7 +215,7 @@ Partial Public Class frmEdit_VC_Handling
 
                 With Panel_Settings_Save
                     'Checks to see if the Setting_Save panel is at size then makes adjustments
-                    If .Height = 0 Then
+                    If Not .Visible Then
                         .Visible = True
                         .Update()
                         While .Height < 170
@@ -294,7 +294,7 @@ Partial Public Class frmEdit_VC_Handling
 
                 With Panel_Settings_Save
                     'Checks to see if the Setting_Save panel is at size then makes adjustments
-                    If .Height = 0 Then
+                    If Not .Visible Then
                         .Visible = True
                         .Update()
                         While .Height < 170
