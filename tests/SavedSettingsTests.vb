@@ -20,9 +20,13 @@ Public Class SavedSettingsTests
                                                       ed.SettingName.Text = "Heavy"
                                                       ed.btnSaveSettings.PerformClick()
                                                       Assert.Equal(1800.0, Kept.Select("SettingName = 'Heavy'")(0)("Mass"))
+                                                      ed.Mass.Focus()
+                                                      Application.DoEvents()
                                                       ed.Mass.Text = "1900"
+                                                      ed.mnuSettings.PerformClick()
                                                       ed.lstSettings.FindItemWithText("Heavy").Selected = True
                                                       ed.mnuSettings_Replace.PerformClick()
+                                                      Assert.True(ed.btnSaveSettings.Visible)
                                                       ed.SettingDescription.Text = "heavier"
                                                       ed.btnSaveSettings.PerformClick()
                                                       Assert.Equal(1900.0, Kept.Select("SettingName = 'Heavy' AND SettingDescription = 'heavier'")(0)("Mass"))
