@@ -106,6 +106,9 @@ Public Class frmMain
     ''' startup-program files next to the application.
     ''' </summary>
     Sub Open_GTA()
+        ' Shown before it is filled: under Mono a list filled while hidden keeps a blank header that
+        ' takes no clicks.
+        lstVehicleData.Visible = True
 
         'Automatically detects the version of GTA 
         If xF.Verify_III_ConfigFile(xDeclare.xD.fiHandlingFile.FullName) Then 'Is this handling a GTA III File?
@@ -177,8 +180,6 @@ Public Class frmMain
         ' change.
         lstVehicleData.ListViewItemSorter = Nothing
 
-
-        lstVehicleData.Visible = True
 
         ' The file counts as unchanged right after loading.
         xDeclare.xS.FileOpen = True
