@@ -20,6 +20,7 @@ Public Class SavedSettingsTests
                                                       ed.SettingName.Text = "Heavy"
                                                       ed.btnSaveSettings.PerformClick()
                                                       Assert.Equal(1800.0, Kept.Select("SettingName = 'Heavy'")(0)("Mass"))
+                                                      ' Going back to a value leaves the settings list, which closes it.
                                                       ed.Mass.Focus()
                                                       Application.DoEvents()
                                                       ed.Mass.Text = "1900"
