@@ -108,40 +108,7 @@ Partial Module xF
     ''' can find it by column name.
     ''' </summary>
     Public Sub List_SAData(ByRef List As ListView)
-        Dim Veh As ListViewItem
-        Dim Data() As DataRow = xD.dbHandlingSA.dtAllVehicles.Select
-        Dim Row, Col As Integer
-
-        With List
-            .BeginUpdate()
-            .Clear()
-
-            For Col = 0 To xD.dbHandlingSA.dtAllVehicles.Columns.Count - 1
-                .Columns.Add(xD.dbHandlingSA.dtAllVehicles.Columns(Col).ColumnName, 0, HorizontalAlignment.Left)
-            Next Col
-
-            For Row = 0 To Data.Length - 1
-                Veh = New ListViewItem
-
-                For Col = 0 To .Columns.Count - 1
-                    If Col = 0 Then
-                        Veh.Text = Data(Row).Item(.Columns(Col).Text)
-                    Else
-                        Veh.SubItems.Add("" & Parse_SA_VehicleOther(.Columns(Col).Text, Data(Row).Item(.Columns(Col).Text)))
-                        Veh.SubItems(Col).Name = .Columns(Col).Text
-                    End If
-                Next
-
-                .Items.Add(Veh)
-            Next
-
-            .Columns(0).Width = 100
-            For Col = 1 To .Columns.Count - 1
-                .Columns(Col).AutoResize(xO.ColumnResizeStyle)
-            Next Col
-
-            .EndUpdate()
-        End With
+        List_Vehicles(List, xD.dbHandlingSA.dtAllVehicles)
     End Sub
 
 #End Region
@@ -191,17 +158,21 @@ Partial Module xF
     ''' "0" when none is ticked.
     ''' </summary>
     Public Function Get_Flags_SA_Model(ByRef List As ListView) As String
-        Return Get_Flags_SA(List, SA_ModelFlags)
+        Return Get_Flags_FromNames(List, SA_ModelFlags)
     End Function
 
     ''' <summary>
     ''' The reverse of Load_Flags_SA_Handling, in the same form as Get_Flags_SA_Model.
     ''' </summary>
     Public Function Get_Flags_SA_Handling(ByRef List As ListView) As String
-        Return Get_Flags_SA(List, SA_HandlingFlags)
+        Return Get_Flags_FromNames(List, SA_HandlingFlags)
     End Function
 
-    Private Function Get_Flags_SA(ByRef List As ListView, ByVal Names() As String) As String
+    ''' <summary>
+    ''' Item n of Names is bit n of the flags (VC and SA); the ticked ones are summed and written in
+    ''' hex without leading zeros.
+    ''' </summary>
+    Private Function Get_Flags_FromNames(ByRef List As ListView, ByVal Names() As String) As String
         Dim Flags As Long = 0
         For Bit As Integer = 0 To Names.Length - 1
             If Names(Bit) <> "" AndAlso List.Items(Names(Bit)).Checked Then Flags += CLng(1) << Bit

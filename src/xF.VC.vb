@@ -12,11 +12,7 @@ Partial Module xF
     ''' ticked gives "0". Like the loader, it needs the names set by SetupFlagListVC.
     ''' </summary>
     Public Function Get_Flags_VC(ByRef List As ListView) As String
-        Dim Flags As Integer = 0
-        For i As Integer = 0 To FlagsVC.Length - 1
-            If List.Items(FlagsVC(i)).Checked = True Then Flags += 1 << i
-        Next
-        Return Hex(Flags)
+        Return Get_Flags_FromNames(List, FlagsVC)
     End Function
 
     ''' <summary>
@@ -46,6 +42,13 @@ Partial Module xF
     ''' Each subitem is named after its column, which SaveVehicleData_ToList looks up.
     ''' </summary>
     Public Sub List_VCData(ByRef List As ListView)
+        List_Vehicles(List, xD.dbHandlingVC.dtAllVehicles)
+    End Sub
+
+    ''' <summary>
+    ''' Lists a VC or SA vehicle table; both editions share the codes Parse_VC_VehicleOther reads.
+    ''' </summary>
+    Private Sub List_Vehicles(ByRef List As ListView, ByVal Table As DataTable)
         Dim Veh As ListViewItem
         Dim Data() As DataRow
         Dim Row, Col As Integer
@@ -53,11 +56,11 @@ Partial Module xF
         With List
             .BeginUpdate()
             .Clear()
-            For Col = 0 To xD.dbHandlingVC.dtAllVehicles.Columns.Count - 1
-                .Columns.Add(xD.dbHandlingVC.dtAllVehicles.Columns(Col).ColumnName, 0, HorizontalAlignment.Left)
+            For Col = 0 To Table.Columns.Count - 1
+                .Columns.Add(Table.Columns(Col).ColumnName, 0, HorizontalAlignment.Left)
             Next Col
 
-            Data = xD.dbHandlingVC.dtAllVehicles.Select
+            Data = Table.Select
             For Row = 0 To Data.Length - 1
                 ' The first column is shown as stored; the others in their readable form.
                 Veh = New ListViewItem(CStr(Data(Row).Item(0)))
