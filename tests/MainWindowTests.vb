@@ -112,4 +112,34 @@ Public Class MainWindowTests
                  Assert.Equal(MyProject.Application.Info.Title, title)
              End Sub)
     End Sub
+
+    <Fact>
+    Public Sub StatusBar_LeftClickOpensTheFolder_RightClickOpensTheHandlingFile()
+        OnUi(Sub()
+                 ' The explorer.exe and notepad.exe stand-ins append the argument they got to /tmp/<name>.txt.
+                 Dim stubs As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../../stubs"))
+                 Environment.SetEnvironmentVariable("PATH", stubs & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+                 Dim records() As String = {"/tmp/explorer.exe.txt", "/tmp/notepad.exe.txt"}
+                 For Each record As String In records
+                     File.Delete(record)
+                 Next
+                 Dim game As String = MakeGame(III_Line)
+                 Dim main As frmMain = StartProgram(game)
+                 ' A click on the status strip over the label, as the mouse gives it.
+                 Dim at As Drawing.Point = main.lblDatabase.Bounds.Location + New Drawing.Size(5, 5)
+                 Dim click = Sub(button As MouseButtons)
+                                 For Each name As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
+                                     GetType(ToolStrip).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.SB1, {New MouseEventArgs(button, 1, at.X, at.Y, 0)})
+                                 Next
+                             End Sub
+                 click(MouseButtons.Left)
+                 click(MouseButtons.Right)
+                 For i As Integer = 1 To 50
+                     If records.All(AddressOf File.Exists) Then Exit For
+                     Threading.Thread.Sleep(100)
+                 Next
+                 Assert.Equal({game}, File.ReadAllLines(records(0)))
+                 Assert.Equal({game & "\Data\Handling.cfg"}, File.ReadAllLines(records(1)))
+             End Sub)
+    End Sub
 End Class
