@@ -117,8 +117,7 @@ Public Class MainWindowTests
     Public Sub StatusBar_LeftClickOpensTheFolder_RightClickOpensTheHandlingFile()
         OnUi(Sub()
                  ' The explorer.exe and notepad.exe stand-ins append the argument they got to /tmp/<name>.txt.
-                 Dim stubs As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../../stubs"))
-                 Environment.SetEnvironmentVariable("PATH", stubs & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+                 Environment.SetEnvironmentVariable("PATH", Stubs & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
                  Dim records() As String = {"/tmp/explorer.exe.txt", "/tmp/notepad.exe.txt"}
                  For Each record As String In records
                      File.Delete(record)

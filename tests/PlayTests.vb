@@ -4,7 +4,7 @@ Public Class PlayTests
         OnUi(Sub()
                  Dim game As String = MakeGame(III_Line)
                  ' The game stand-in appends "<name> started in <working folder>" to started.txt beside itself.
-                 Dim stub As String = Path.Combine(AppContext.BaseDirectory, "../../../../stubs/game.sh")
+                 Dim stub As String = Path.Combine(Stubs, "game.sh")
                  File.Copy(stub, Path.Combine(game, "gta3.exe"))
                  File.Copy(stub, Path.Combine(game, "first.exe"))
                  Answer("OK", "Yes")

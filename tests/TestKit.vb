@@ -11,6 +11,9 @@ Module TestKit
     Public Const III_Line As String = "LANDSTAL 1700.0 2.2 5.0 2.0 0.0 0.0 -0.2 75 0.75 0.85 0.5 4 160.0 22.0 4 D 5.5 0.5 0 35.0 1.0 0.1 0.44 0.6 20000 0.35 -0.15 0.5 20 1 1"
     Public Const VC_Line As String = "LANDSTAL 1700.0 2.2 4.4 1.8 0.0 0.0 -0.3 85 0.75 0.85 0.5 5 160.0 25.0 4 D 8.5 0.45 0 30.0 1.2 0.1 0.0 0.3 10000 0.3 -0.2 0.5 0.0 4011 0 1"
 
+    ''' <summary>The stand-ins folder, stubs/ at the repository's root.</summary>
+    Public ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../../stubs"))
+
     Private ReadOnly Answers As New Queue(Of String)
     Private Unanswered As String
 

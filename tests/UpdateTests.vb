@@ -26,7 +26,7 @@ Public Class UpdateTests
     ''' </summary>
     <Fact>
     Public Sub UpdateCheckAtStart_OffersTheServedVersion_YesAndSaveDownloadIt()
-        Dim served As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "../../../../stubs/update"))
+        Dim served As String = Path.Combine(Stubs, "update")
         Dim free As New Sockets.TcpListener(IPAddress.Loopback, 0)
         free.Start()
         Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
@@ -63,10 +63,10 @@ Public Class UpdateTests
                      SynchronizationContext.SetSynchronizationContext(New ThisThreadContext)
                      WhenReady(Function() SaveButton() IsNot Nothing,
                                Sub()
-                                   Dim dialog As Form = SaveButton.FindForm
-                                   Dim name As Control = AllControls(dialog).First(Function(c) TypeOf c Is ComboBox AndAlso c.Text.EndsWith(".zip"))
+                                   Dim save As Button = SaveButton()
+                                   Dim name As Control = AllControls(save.FindForm).First(Function(c) TypeOf c Is ComboBox AndAlso c.Text.EndsWith(".zip"))
                                    name.Text = saved
-                                   SaveButton.PerformClick()
+                                   save.PerformClick()
                                End Sub)
                      ' The first is the note that default settings were saved, as at any first start.
                      Answer("OK", "Yes", "OK")
