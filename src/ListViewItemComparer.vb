@@ -64,7 +64,7 @@ Class ListViewItemComparer
             End If
 
         Catch ex As Exception
-            Return -1
+            Return 0
         End Try
     End Function
 End Class

@@ -24,15 +24,11 @@ Public Class Updater
             Try
                 strURL = strURL & My.Application.Info.Title.Replace(" ", "_") & ".txt"
                 Dim rqRequest As WebRequest = WebRequest.Create(strURL)
-                Dim rsResponse As WebResponse = rqRequest.GetResponse
-                Dim stmReader As Stream = rsResponse.GetResponseStream
-                Dim srRead As StreamReader = New StreamReader(stmReader)
-                strUpdateAppName = srRead.ReadLine.Trim
-                strUpdateURL = srRead.ReadLine.Trim
-                strUpdateVersion = srRead.ReadLine.Trim
-                srRead.Close()
-                stmReader.Close()
-                rsResponse.Close()
+                Using rsResponse As WebResponse = rqRequest.GetResponse, stmReader As Stream = rsResponse.GetResponseStream, srRead As StreamReader = New StreamReader(stmReader)
+                    strUpdateAppName = srRead.ReadLine.Trim
+                    strUpdateURL = srRead.ReadLine.Trim
+                    strUpdateVersion = srRead.ReadLine.Trim
+                End Using
                 If My.Application.Info.Title = strUpdateAppName Then
                     If Not My.Application.Info.Version.ToString(4) = strUpdateVersion Then
                         e.Result = True
@@ -62,7 +58,7 @@ Public Class Updater
                         MsgBox(My.Application.Info.Title & " v" & strUpdateVersion & " was saved to the following location:" & vbNewLine & strUpdateSaveFile, MsgBoxStyle.Information)
                     End If
                 Catch ex As Exception
-                    If ex.Message = "The operation was canceled." Then
+                    If TypeOf ex Is OperationCanceledException Then
                         Try
                             File.Delete(strUpdateSaveFile)
                         Catch

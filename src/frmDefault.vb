@@ -27,8 +27,8 @@ Public Class frmDefault
   ''' its top-left.
   ''' </summary>
   Private Sub EnsureVisible_Border()
-    If Me.Left + Me.Width > My.Computer.Screen.WorkingArea.Width Then Me.Left = My.Computer.Screen.WorkingArea.Width - Me.Width
-    If Me.Top + Me.Height > My.Computer.Screen.WorkingArea.Height Then Me.Top = My.Computer.Screen.WorkingArea.Height - Me.Height
+    If Me.Left + Me.Width > My.Computer.Screen.WorkingArea.Right Then Me.Left = My.Computer.Screen.WorkingArea.Right - Me.Width
+    If Me.Top + Me.Height > My.Computer.Screen.WorkingArea.Bottom Then Me.Top = My.Computer.Screen.WorkingArea.Bottom - Me.Height
     If Me.Left < My.Computer.Screen.WorkingArea.Left Then Me.Left = My.Computer.Screen.WorkingArea.Left
     If Me.Top < My.Computer.Screen.WorkingArea.Top Then Me.Top = My.Computer.Screen.WorkingArea.Top
   End Sub
@@ -44,6 +44,8 @@ Public Class frmDefault
   End Sub
 
   Private Sub frmDefault_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    ' Only the user's own close hides the window; a shutdown or the program's exit closes it.
+    If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
     e.Cancel = True
     Me.Hide()
   End Sub

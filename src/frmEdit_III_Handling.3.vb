@@ -8,7 +8,7 @@ Partial Public Class frmEdit_III_Handling
     ''' row is compared.
     ''' </summary>
     Private Function CompareCurrent_ToSavedSettings(ByVal strSettingName As String) As Boolean
-        Dim tmpRow As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & strSettingName & "'")(0)
+        Dim tmpRow As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(strSettingName, "'", "''") & "'")(0)
         If Not CDbl(Mass.Text) = tmpRow.Item("Mass") Then Return False
         If Not PercentSubmerged.Text = tmpRow.Item("PercentSubmerged") Then Return False
         If Not SeatOffsetDistance.Text = tmpRow.Item("SeatOffsetDistance") Then Return False
@@ -53,7 +53,7 @@ Partial Public Class frmEdit_III_Handling
         Dim trgFind As Control
         ' Exactly one row must match. Zero or several matches stop the load before any field is
         ' touched.
-        Dim Rows() As DataRow = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & VehicleName & "'")
+        Dim Rows() As DataRow = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & Replace(VehicleName, "'", "''") & "'")
         If Rows.Length > 1 Then
             MsgBox("Duplicate vehicle identifiers found, cannot load", MsgBoxStyle.Critical)
             Exit Sub
@@ -84,7 +84,7 @@ Partial Public Class frmEdit_III_Handling
         xF.Load_Flags_III(Flags.Text, lstFlags)
     End Sub
     Private Sub Load_SavedSettings()
-        Dim Settings As DataRow() = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "'")
+        Dim Settings As DataRow() = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "'")
         cmbSettings.Items.Clear()
         cmbSettings.BeginUpdate()
         cmbSettings.Text = ""
@@ -115,13 +115,13 @@ Partial Public Class frmEdit_III_Handling
             ' Notes are shown only when a preset matched; otherwise they stay empty from
             ' Load_VehicleData.
             If Not cmbSettings.Text = "" Then
-                Dim Row As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & cmbSettings.Text & "'")(0)
+                Dim Row As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(cmbSettings.Text, "'", "''") & "'")(0)
                 txtNotes.Text = Row.Item("SettingNotes")
             End If
         End If
     End Sub
     Private Sub Load_SelectedSetting(ByVal SettingName As String)
-        Dim Row As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & SettingName & "'")(0)
+        Dim Row As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(SettingName, "'", "''") & "'")(0)
         Dim result As Object
         Dim strFieldName As String
         Dim trgFind As Control
@@ -205,7 +205,7 @@ Err_Handler:
     Private Sub SaveVehicleData_ToSettings_Replace()
         Dim strFields As String
         ' Looks the row up by the trimmed name, the same form in which presets are stored.
-        strFields = "Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & Trim(SettingName.Text) & "'"
+        strFields = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(Trim(SettingName.Text), "'", "''") & "'"
         Dim Row As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select(strFields)(0)
         For i As Integer = 0 To Row.Table.Columns.Count - 1
             Dim strFieldName As String = Row.Table.Columns(i).ColumnName

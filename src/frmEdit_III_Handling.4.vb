@@ -13,7 +13,7 @@ Partial Public Class frmEdit_III_Handling
 
         'CHECK IF NO DEFAULT SETTINGS EXIST. IF NOT SAVE CURRENT SETTINGS WITH DEFAULT NAME
         'Check if Vehicle already has a saved setting
-        Dim SearchString As String = "Vehicle = '" & Vehicle.Text & "' AND " & _
+        Dim SearchString As String = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND " & _
                                      "SettingName = 'Default'"
 
         Dim Vehicle_SettingsNewRows As DataRow()
@@ -93,17 +93,19 @@ Partial Public Class frmEdit_III_Handling
         Dim VehicleItem As ListViewItem = frmMain.lstVehicleData.SelectedItems(0)
 
         'Search dtAllVehicles
-        ID_rows = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & VehicleItem.Text & "'")
+        ID_rows = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & Replace(VehicleItem.Text, "'", "''") & "'")
 
         ' The vehicle name must match exactly one handling row. With zero or several matches
         ' nothing is written.
         If ID_rows.Length > 1 Then
             'Duplicate vehicles, cant save
             MsgBox("Duplicate vehicle identifiers, cannot save", MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Default
             Exit Sub
         ElseIf ID_rows.Length = 0 Then
             'No vehicle found, cant save
             MsgBox("No vehicle identifier found, cannot save", MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Default
             Exit Sub
         Else
             Dim thisRow As DataRow = ID_rows(0)
@@ -182,8 +184,8 @@ Partial Public Class frmEdit_III_Handling
             ' The row for the preset named in the combo is reselected, so the panel opens on the
             ' active preset.
             lstSettings.SelectedItems.Clear()
-            If cmbSettings.Text <> "" Then
-                lstSettings.FindItemWithText(cmbSettings.Text).Selected = True
+            If cmbSettings.Text <> "" AndAlso lstSettings.FindItemWithText(cmbSettings.Text, False, 0, False) IsNot Nothing Then
+                lstSettings.FindItemWithText(cmbSettings.Text, False, 0, False).Selected = True
             End If
 
             ' Called directly to set the Replace and Delete buttons for the current selection.
@@ -351,7 +353,7 @@ Partial Public Class frmEdit_III_Handling
 
             ' The selected list text is the preset name. The first row for this vehicle with that
             ' name is used.
-            thisRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "'" & " AND " & "SettingName = " & "'" & lstSettings.SelectedItems(0).Text & "'")(0)
+            thisRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "'" & " AND " & "SettingName = " & "'" & Replace(lstSettings.SelectedItems(0).Text, "'", "''") & "'")(0)
 
             SettingName.Text = thisRow.Item("SettingName")
             SettingDescription.Text = thisRow.Item("SettingDescription")
@@ -419,7 +421,7 @@ Partial Public Class frmEdit_III_Handling
         ' the list item and the combo entry.
         Do While lstSettings.SelectedItems.Count <> 0
             RemoveItem = lstSettings.SelectedItems(0).Text
-            thisRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "'" & " AND " & "SettingName = " & "'" & RemoveItem & "'")(0)
+            thisRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "'" & " AND " & "SettingName = " & "'" & Replace(RemoveItem, "'", "''") & "'")(0)
             thisRow.Delete()
             lstSettings.SelectedItems(0).Remove()
             cmbSettings.Items.Remove(RemoveItem)

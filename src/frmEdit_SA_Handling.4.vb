@@ -2,14 +2,14 @@ Partial Public Class frmEdit_SA_Handling
     Inherits System.Windows.Forms.Form
 
 #Region "Save Vehicle Data"
-    Private Sub SaveVehicleData_ToSettings_New()
+    Private Function SaveVehicleData_ToSettings_New() As Boolean
         Dim field As String
         Dim row As DataRow = xD.dbSavedSettingsSA.dtVehicles.NewRow
         Dim control As Control
         On Error GoTo error_handler
         ' Each column name must match a control on the form, searched through nested containers. A
         ' column with no matching control makes the index fail, and the error handler then runs
-        ' before the row is added, so the table is left unchanged.
+        ' before the row is added, so the table is left unchanged and False is returned.
         For col As Integer = 0 To row.Table.Columns.Count - 1 'run through each column and assign it's new value
             field = row.Table.Columns(col).ColumnName
             ' The preset name, description and notes are read here through their own controls.
@@ -32,20 +32,20 @@ Partial Public Class frmEdit_SA_Handling
         ' by Save_SavedSettings_ToFile.
         row.AcceptChanges()
         xD.dbSavedSettingsSA.dtVehicles.AcceptChanges()
-        Exit Sub
+        Return True
 error_handler:
         If IsNothing(Err.Description) Then
             MsgBox("An error occured while saving data to Settings Database", MsgBoxStyle.Critical, "Error")
         Else
             MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "Error")
         End If
-        Exit Sub
-    End Sub
+        Return False
+    End Function
     Private Sub SaveVehicleData_ToSettings_Replace()
         Dim field As String
         ' A preset is found by vehicle plus setting name. This is why SettingName is read-only in
         ' Replace mode: renaming would miss the row.
-        Dim filter As String = "Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & Trim(SettingName.Text) & "'"
+        Dim filter As String = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(Trim(SettingName.Text), "'", "''") & "'"
         ' A matching preset must already exist. This lookup comes before the error handler is set,
         ' so it is not handled by it.
         Dim row As DataRow = xD.dbSavedSettingsSA.dtVehicles.Select(filter)(0)
@@ -103,7 +103,7 @@ error_handler:
         Vehicle.Focus()
         Vehicle.SelectAll()
         'form is loaded, so see if there's an applieable default setting
-        Dim rowfilter As String = "Vehicle = '" & Vehicle.Text & "' AND SettingName = 'Default'"
+        Dim rowfilter As String = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = 'Default'"
         Dim rows() As DataRow = xD.dbSavedSettingsSA.dtVehicles.Select(rowfilter)
         If rows.Length = 0 Then 'add a new default config
             ' These boxes are filled because SaveVehicleData_ToSettings_New reads the preset
@@ -111,7 +111,7 @@ error_handler:
             SettingName.Text = "Default"
             SettingDescription.Text = "Default settings before modified with GTA Setting Manager"
             SettingNotes.Text = "Default settings before modified with GTA Setting Manager"
-            SaveVehicleData_ToSettings_New()
+            If Not SaveVehicleData_ToSettings_New() Then SettingName.Text = "" : SettingDescription.Text = "" : SettingNotes.Text = "" : FormLoaded = True : Exit Sub
             Save_SavedSettings_ToFile()
             'Add to ListView
             Dim LI As ListViewItem = New ListViewItem
@@ -155,13 +155,15 @@ error_handler:
             LI = .lstVehicleData.SelectedItems(0)
             ' Exactly one row in dtAllVehicles must match the vehicle. Both zero and more than one
             ' stop the save.
-            Rows = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & LI.Text & "'") 'identify the object changed
+            Rows = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & Replace(LI.Text, "'", "''") & "'") 'identify the object changed
             'check if there is any doubles, or no rows at all the filter returns
             If Rows.Length > 1 Then
                 MsgBox("Duplicate vehicle identifiers, cannot save", MsgBoxStyle.Critical)
+                Me.Cursor = Cursors.Default
                 Exit Sub
             ElseIf Rows.Length = 0 Then
                 MsgBox("No vehicle identifier found, cannot save", MsgBoxStyle.Critical)
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             Dim Row As DataRow = Rows(0)
@@ -217,8 +219,8 @@ error_handler:
                 If mnuSettings_Replace.Checked Then mnuSettings_Replace.Checked = False
             Case EXPANDING
                 lstSettings.SelectedItems.Clear()
-                ' FindItemWithText selects the first item whose text starts with the combo text.
-                If cmbSettings.Text <> "" Then lstSettings.FindItemWithText(cmbSettings.Text, False, 0).Selected = True
+                ' The item whose text is the combo text is selected, when the list holds one.
+                If cmbSettings.Text <> "" AndAlso lstSettings.FindItemWithText(cmbSettings.Text, False, 0, False) IsNot Nothing Then lstSettings.FindItemWithText(cmbSettings.Text, False, 0, False).Selected = True
                 ' This is called directly so the Replace and Delete buttons match the new
                 ' selection.
                 lstSettings_SelectedIndexChanged(Me, Nothing)
@@ -316,7 +318,7 @@ error_handler:
                 If Not Verify_VehicleData() Then mnuSettings_Replace.Checked = False : mnuSettings.Checked = False : Exit Sub 'bad data somewhere
                 ' Replace works on exactly one selected preset.
                 If lstSettings.SelectedItems.Count <> 1 Then Exit Sub 'bad selected item(s)
-                Dim row As DataRow = xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & lstSettings.SelectedItems(0).Text & "'")(0)
+                Dim row As DataRow = xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(lstSettings.SelectedItems(0).Text, "'", "''") & "'")(0)
                 SettingName.Text = CStr(row.Item("SettingName"))
                 SettingDescription.Text = CStr(row.Item("SettingDescription"))
                 SettingNotes.Text = CStr(row.Item("SettingNotes"))
@@ -361,7 +363,7 @@ error_handler:
         ' number of selected presets.
         Do Until lstSettings.SelectedItems.Count = 0
             Dim name As String = lstSettings.SelectedItems(0).Text
-            row = xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & name & "'")(0)
+            row = xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(name, "'", "''") & "'")(0)
             ' Deleted rows are only marked here; AcceptChanges below removes them before the file
             ' is written.
             row.Delete()
@@ -386,7 +388,7 @@ error_handler:
         Select Case Trim(btnSaveSettings.Text)
             Case "Save"
                 If Not Verify_SettingData_New() Then Me.Cursor = Cursors.Default : Exit Sub 'bad data
-                SaveVehicleData_ToSettings_New()
+                If Not SaveVehicleData_ToSettings_New() Then Me.Cursor = Cursors.Default : Exit Sub 'not stored
                 Save_SavedSettings_ToFile()
                 'Add to ListView
                 Dim LI As ListViewItem = New ListViewItem

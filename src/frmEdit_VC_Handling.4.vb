@@ -7,7 +7,7 @@ Partial Public Class frmEdit_VC_Handling
         Vehicle.SelectAll()
 
         Dim query As String
-        query = "Vehicle = '" & Vehicle.Text & "' AND SettingName = 'Default'"
+        query = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = 'Default'"
         Dim rows() As DataRow
         rows = xD.dbSavedSettingsVC.dtVehicles.Select(query)
 
@@ -69,13 +69,15 @@ Partial Public Class frmEdit_VC_Handling
         Dim rows As DataRow()
 
         'Find the appropriate row
-        rows = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & item.Text & "'")
+        rows = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & Replace(item.Text, "'", "''") & "'")
 
         If rows.Length > 1 Then
             MsgBox("Duplicate vehicle identifiers, cannot save", MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Default
             Exit Sub
         ElseIf rows.Length = 0 Then
             MsgBox("No vehicle identifier found, cannot save", MsgBoxStyle.Critical)
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -140,8 +142,8 @@ Partial Public Class frmEdit_VC_Handling
             Case OpenYN
                 'Selects an Item based on the fact the Setting Name is written into the ComboBox
                 lstSettings.SelectedItems.Clear()
-                If cmbSettings.Text <> "" Then
-                    lstSettings.FindItemWithText(cmbSettings.Text).Selected = True
+                If cmbSettings.Text <> "" AndAlso lstSettings.FindItemWithText(cmbSettings.Text, False, 0, False) IsNot Nothing Then
+                    lstSettings.FindItemWithText(cmbSettings.Text, False, 0, False).Selected = True
                 End If
                 lstSettings_SelectedIndexChanged(Me, Nothing)
                 With Panel_Settings
@@ -279,7 +281,7 @@ Partial Public Class frmEdit_VC_Handling
                     Exit Sub
                 End If
 
-                Dim row As DataRow = xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & lstSettings.SelectedItems(0).Text & "'")(0)
+                Dim row As DataRow = xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(lstSettings.SelectedItems(0).Text, "'", "''") & "'")(0)
                 SettingName.Text = row.Item("SettingName")
                 SettingDescription.Text = row.Item("SettingDescription")
                 SettingNotes.Text = row.Item("SettingNotes")
@@ -339,7 +341,7 @@ Partial Public Class frmEdit_VC_Handling
 
         While lstSettings.SelectedItems.Count <> 0
             Dim SelectedSetting As String = lstSettings.SelectedItems.Item(0).Text
-            xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Vehicle.Text & "' AND SettingName = '" & SelectedSetting & "'")(0).Delete()
+            xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(SelectedSetting, "'", "''") & "'")(0).Delete()
             lstSettings.SelectedItems(0).Remove()
             cmbSettings.Items.Remove(SelectedSetting)
         End While

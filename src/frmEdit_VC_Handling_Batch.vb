@@ -294,9 +294,9 @@ ExitWithFalse:
                 Application.DoEvents()
             Next 'Next selected item on the form
 
-            ' Cancel is still True here only after a confirmed revert, so a finished pass is the
-            ' only path that commits.
-            If Cancel = False Then
+            ' A finished pass commits, also when Cancel came while its last vehicle was edited (the
+            ' bar is then full); only a confirmed revert leaves it uncommitted.
+            If Cancel = False Or PB1.Value = PB1.Maximum Then
                 'Update status
                 lblStatus.Text = "Saving Changes..."
                 SB1.Refresh()
@@ -322,7 +322,8 @@ ExitWithFalse:
 
         Catch ex As Exception
             MsgBox("The following error has occured" & vbCrLf & "Description: " & ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "SaveVehicles")
-            dtAllVehicles.AcceptChanges()
+            dtAllVehicles.RejectChanges()
+            dtImage.RejectChanges()
 
         End Try
 

@@ -203,9 +203,9 @@ Public Class frmMain
         xDeclare.xD.dbHandlingVC.dtImage.Rows.Clear()
         xDeclare.xD.dbSavedSettingsVC.dtVehicles.Rows.Clear()
 
-        xDeclare.xD.dbHandlingSA.dtAllVehicles.AcceptChanges()
-        xDeclare.xD.dbHandlingSA.dtImage.AcceptChanges()
-        xDeclare.xD.dbSavedSettingsSA.dtVehicles.AcceptChanges()
+        xDeclare.xD.dbHandlingSA.dtAllVehicles.Rows.Clear()
+        xDeclare.xD.dbHandlingSA.dtImage.Rows.Clear()
+        xDeclare.xD.dbSavedSettingsSA.dtVehicles.Rows.Clear()
 
         xDeclare.xD.fiHandlingFile = Nothing
         xDeclare.xD.fiGTAStartupDatabase = Nothing
@@ -341,6 +341,8 @@ Public Class frmMain
                 Select Case xF.Ask_SaveOpenFile
                     Case MsgBoxResult.Yes 'save changes
                         mnuSaveChanges_Click(Me, Nothing)
+                        ' A failed save leaves the file changed: the window stays open with the edits.
+                        If xDeclare.xS.FileChanged Then Me.Cursor = Cursors.Default : e.Cancel = True : Exit Sub
                     Case MsgBoxResult.Cancel
                         Me.Cursor = Cursors.Default
                         e.Cancel = True
@@ -391,6 +393,7 @@ Public Class frmMain
                 Select Case xF.Ask_SaveOpenFile
                     Case MsgBoxResult.Yes 'save changes
                         mnuSaveChanges_Click(Me, Nothing)
+                        If xDeclare.xS.FileChanged Then Me.Cursor = Cursors.Default : Exit Sub 'the save failed
                     Case MsgBoxResult.Cancel
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -511,6 +514,10 @@ SaveError:
                 MsgBox("An error occured and the operation did not complete successfully." & vbNewLine & _
                     "Error Number:" & vbTab & "No information is available", MsgBoxStyle.Critical, "Error")
         End Select
+        ' The writer is closed even when its flush fails again, so the file is not left open.
+        On Error GoTo -1
+        On Error Resume Next
+        If Not sw Is Nothing Then sw.Close()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -534,7 +541,7 @@ SaveError:
                 Select Case xF.Ask_SaveOpenFile
                     Case MsgBoxResult.Yes 'save changes
                         mnuSaveChanges_Click(Me, Nothing)
-
+                        If xDeclare.xS.FileChanged Then Me.Cursor = Cursors.Default : Exit Sub 'the save failed
                     Case MsgBoxResult.Cancel
                         Me.Cursor = Cursors.Default
                         Exit Sub
@@ -985,8 +992,12 @@ SaveError:
 
         If Results > 0 Then
 
-            List.Items.Item(0).Selected = True
-            List.Items.Item(0).EnsureVisible()
+            ' The first marked row is selected; the callers then sort the marked rows to the top.
+            For Each itm In List.Items
+                If itm.ForeColor = Color.Blue Then Exit For
+            Next
+            itm.Selected = True
+            itm.EnsureVisible()
 
             If Results = 1 Then
                 lblResults.Text = " 1 Result"

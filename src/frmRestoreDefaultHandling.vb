@@ -51,11 +51,11 @@ Public Class frmRestoreDefaultHandling
 
             Me.lblStatus.Text = "Restoring vehicle " & (i + 1) & " of " & Me.PB.Maximum & " (" & liSelected.Text & ")"
 
-            viDefault = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & liSelected.Text & "'")(0)
+            viDefault = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
             Try
                 ' An empty Select result makes (0) throw. The vehicle is then skipped with a
                 ' message, and the bar does not step for it.
-                viCurrent = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & liSelected.Text & "' AND SettingName = 'Default'")(0)
+                viCurrent = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
             Catch ex As Exception
                 MsgBox("Vehicle '" & liSelected.Text & "' does not have default settings to apply.", MsgBoxStyle.Exclamation, "Default Settings")
                 Continue For
@@ -106,7 +106,7 @@ Public Class frmRestoreDefaultHandling
                     ' reverted rows, including vehicle i itself.
                     For j = 0 To i
                         liSelected = frmMain.lstVehicleData.SelectedItems(j)
-                        viDefault = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & liSelected.Text & "'")(0)
+                        viDefault = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
                         For Each dcItem In xD.dbHandlingIII.dtAllVehicles.Columns
                             If dcItem.Caption = "Vehicle" Then
                                 Continue For
@@ -131,11 +131,12 @@ Public Class frmRestoreDefaultHandling
             xD.dbHandlingIII.dtAllVehicles.AcceptChanges()
             xD.dbHandlingIII.dtImage.AcceptChanges()
             ' After a complete For loop, VB leaves i at the selected count (3 selected gives i =
-            ' 3). So 1 means a single vehicle, which liSelected still holds.
-            If i = 1 Then
+            ' 3), and the bar has stepped once per vehicle restored. So a single vehicle restored
+            ' is named, as liSelected still holds it; otherwise the restored ones are counted.
+            If i = 1 And Me.PB.Value = 1 Then
                 Me.lblStatus.Text = "Finished restoring default settings for '" & liSelected.Text & "'"
             Else
-                Me.lblStatus.Text = "Finished restoring default settings for " & i & " vehicles."
+                Me.lblStatus.Text = "Finished restoring default settings for " & Me.PB.Value & " vehicles."
             End If
             xS.FileChanged = True
             frmMain.mnuSaveChanges.Enabled = True
@@ -162,9 +163,9 @@ Public Class frmRestoreDefaultHandling
 
             Me.lblStatus.Text = "Restoring vehicle " & (i + 1) & " of " & Me.PB.Maximum & " (" & liSelected.Text & ")"
 
-            viDefault = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & liSelected.Text & "'")(0)
+            viDefault = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
             Try
-                viCurrent = xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & liSelected.Text & "' AND SettingName = 'Default'")(0)
+                viCurrent = xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
             Catch ex As Exception
                 MsgBox("Vehicle '" & liSelected.Text & "' does not have default settings to apply.", MsgBoxStyle.Exclamation, "Default Settings")
                 Continue For
@@ -203,7 +204,7 @@ Public Class frmRestoreDefaultHandling
                     xD.dbHandlingVC.dtImage.RejectChanges()
                     For j = 0 To i
                         liSelected = frmMain.lstVehicleData.SelectedItems(j)
-                        viDefault = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & liSelected.Text & "'")(0)
+                        viDefault = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
                         For Each dcItem In xD.dbHandlingVC.dtAllVehicles.Columns
                             If dcItem.Caption = "Vehicle" Then
                                 Continue For
@@ -224,10 +225,10 @@ Public Class frmRestoreDefaultHandling
             Me.lblStatus.Text = "Saving Changes..."
             xD.dbHandlingVC.dtAllVehicles.AcceptChanges()
             xD.dbHandlingVC.dtImage.AcceptChanges()
-            If i = 1 Then
+            If i = 1 And Me.PB.Value = 1 Then
                 Me.lblStatus.Text = "Finished restoring default settings for '" & liSelected.Text & "'"
             Else
-                Me.lblStatus.Text = "Finished restoring default settings for " & i & " vehicles."
+                Me.lblStatus.Text = "Finished restoring default settings for " & Me.PB.Value & " vehicles."
             End If
             xS.FileChanged = True
             frmMain.mnuSaveChanges.Enabled = True
@@ -253,9 +254,9 @@ Public Class frmRestoreDefaultHandling
 
             Me.lblStatus.Text = "Restoring vehicle " & (i + 1) & " of " & Me.PB.Maximum & " (" & liSelected.Text & ")"
 
-            viDefault = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & liSelected.Text & "'")(0)
+            viDefault = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
             Try
-                viCurrent = xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & liSelected.Text & "' AND SettingName = 'Default'")(0)
+                viCurrent = xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
             Catch ex As Exception
                 MsgBox("Vehicle '" & liSelected.Text & "' does not have default settings to apply.", MsgBoxStyle.Exclamation, "Default Settings")
                 Continue For
@@ -294,7 +295,7 @@ Public Class frmRestoreDefaultHandling
                     xD.dbHandlingSA.dtImage.RejectChanges()
                     For j = 0 To i
                         liSelected = frmMain.lstVehicleData.SelectedItems(j)
-                        viDefault = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & liSelected.Text & "'")(0)
+                        viDefault = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
                         For Each dcItem In xD.dbHandlingSA.dtAllVehicles.Columns
                             If dcItem.Caption = "Vehicle" Then
                                 Continue For
@@ -315,10 +316,10 @@ Public Class frmRestoreDefaultHandling
             Me.lblStatus.Text = "Saving Changes..."
             xD.dbHandlingSA.dtAllVehicles.AcceptChanges()
             xD.dbHandlingSA.dtImage.AcceptChanges()
-            If i = 1 Then
+            If i = 1 And Me.PB.Value = 1 Then
                 Me.lblStatus.Text = "Finished restoring default settings for '" & liSelected.Text & "'"
             Else
-                Me.lblStatus.Text = "Finished restoring default settings for " & i & " vehicles."
+                Me.lblStatus.Text = "Finished restoring default settings for " & Me.PB.Value & " vehicles."
             End If
             xS.FileChanged = True
             frmMain.mnuSaveChanges.Enabled = True

@@ -229,7 +229,8 @@ Public Class frmStartupProgram
     End Sub
 
     Private Sub dlgOpen_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dlgOpen.FileOk
-        'nothing to do right now
+        ' A confirmed file tells GetFile that the dialog was not cancelled.
+        pbCancelOpen = False
     End Sub
 
     Private Sub frmStartupProgram_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown

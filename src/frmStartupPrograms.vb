@@ -127,15 +127,17 @@ Public Class frmStartupPrograms
                     Dim bRun As Boolean = False
                     Dim pStartInfo As ProcessStartInfo = GetProcessStartInfo_FromProgramDataRow(drStartupProgram)
 
-                    For i = 0 To pProcessList.Length - 1
-                        ' Only the file name without folder or extension is compared with
-                        ' ProcessName. For example, "C:\Tools\helper.exe" matches any running
-                        ' process named "helper", whatever its location.
-                        If System.IO.Path.GetFileNameWithoutExtension(pStartInfo.FileName) = pProcessList(i).ProcessName Then
-                            bRun = True
-                            Exit For
-                        End If
-                    Next
+                    If Not pStartInfo Is Nothing Then
+                        For i = 0 To pProcessList.Length - 1
+                            ' Only the file name without folder or extension is compared with
+                            ' ProcessName. For example, "C:\Tools\helper.exe" matches any running
+                            ' process named "helper", whatever its location.
+                            If System.IO.Path.GetFileNameWithoutExtension(pStartInfo.FileName) = pProcessList(i).ProcessName Then
+                                bRun = True
+                                Exit For
+                            End If
+                        Next
+                    End If
 
                     ' pStartInfo is Nothing when the row could not be converted. That row is
                     ' skipped and the loop goes on with the next one.

@@ -346,7 +346,8 @@ err_Verify_III_ConfigFile:
 
     ''' <summary>
     ''' Reloads both tables from the file. Every line, comments included, goes to dtImage so the
-    ''' file can be written back in order. Only lines without ";" also become vehicle rows.
+    ''' file can be written back in order. Only lines without ";" that hold all 32 values also
+    ''' become vehicle rows, so blank lines stay in the image only.
     ''' </summary>
     Public Sub Load_HandlingDataIII(ByVal HandlingFile As String)
         Dim drNew As DataRow
@@ -367,7 +368,7 @@ err_Verify_III_ConfigFile:
                 drNew.Item("Data") = strText
                 xD.dbHandlingIII.dtImage.Rows.Add(drNew)
 
-                If InStr(strText, ";", CompareMethod.Text) = 0 Then
+                If InStr(strText, ";", CompareMethod.Text) = 0 And Verify_III_Vehicle(strText) Then
                     'Convert string to data row
                     strRowData = Parse_III_Vehicle(strText)
 
@@ -415,7 +416,7 @@ err_Verify_III_ConfigFile:
                 'Import Txt file into a datatable
                 'Create Original data table
                 strText = TextFileReader.ReadLine()
-                If InStr(strText, ";", CompareMethod.Text) = 0 Then
+                If InStr(strText, ";", CompareMethod.Text) = 0 And Verify_III_Vehicle(strText) Then
                     strRowData = Parse_III_Vehicle(strText)
 
                     drNew = dtNew.NewRow

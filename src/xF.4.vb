@@ -22,7 +22,7 @@ Partial Module xF
 ' row keeps the values written for earlier columns.
 Err_Handler:
         MsgBox("Setting:" & vbTab & "'" & Row.Table.Columns(i).ColumnName & "'" & vbCrLf & _
-        "Value:" & vbTab & "'" & Vehicle.SubItems(Row.Table.Columns(i).ColumnName).Text & "'")
+        "Value:" & vbTab & "'" & Vehicle.SubItems(Row.Table.Columns(i).ColumnName)?.Text & "'")
     End Sub
 
     ''' <summary>
@@ -236,7 +236,7 @@ Err_Handler:
 
     ''' <summary>
     ''' Clears both tables first. Every line goes into dtImage verbatim and in order; lines without
-    ''' ";" before the marker also go into dtAllVehicles.
+    ''' ";" before the marker that hold all 33 values also go into dtAllVehicles.
     ''' </summary>
     Public Sub Load_HandlingDataVC(ByVal HandlingFile As String)
         Dim drData As DataRow
@@ -264,7 +264,7 @@ Err_Handler:
                 ' dtImage.
                 If InStr(strLineofData, "identifies this line") > 0 Then IsCustom = True
 
-                If InStr(strLineofData, ";", CompareMethod.Text) = 0 And Not IsCustom Then
+                If InStr(strLineofData, ";", CompareMethod.Text) = 0 And Not IsCustom And Verify_VC_Vehicle(strLineofData) Then
                     Dim strEntry As String
                     Dim geOld() As String = Parse_VC_Vehicle(strLineofData)
                     drData = xD.dbHandlingVC.dtAllVehicles.NewRow
@@ -318,7 +318,7 @@ Err_Handler:
                 strLineofData = tfpHandlingData.ReadLine
                 If InStr(strLineofData, "identifies this line") > 0 Then IsCustom = True
 
-                If InStr(strLineofData, ";", CompareMethod.Text) = 0 And Not IsCustom Then
+                If InStr(strLineofData, ";", CompareMethod.Text) = 0 And Not IsCustom And Verify_VC_Vehicle(strLineofData) Then
                     Dim strEntry As String
                     Dim geOld() As String = Parse_VC_Vehicle(strLineofData)
                     drData = tableData.NewRow

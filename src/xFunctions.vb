@@ -23,8 +23,8 @@ Partial Module xF
                     ' match case-sensitive, unlike the module's text default.
                     If InStr(line_Text, "identifies this line", CompareMethod.Binary) > 0 Then FoundComment = True
 
-                    ' Any line containing a semicolon anywhere is skipped.
-                    If InStr(line_Text, ";") = 0 And FoundComment = False Then
+                    ' Any line containing a semicolon anywhere is skipped, and so is a blank one.
+                    If InStr(line_Text, ";") = 0 And FoundComment = False And Parse_SA_Vehicle(line_Text).Length > 0 Then
 
                         Columns = Parse_SA_Vehicle(line_Text)
                         dr = .NewRow

@@ -21,7 +21,7 @@ Module xLoad
         If xS.RegSettings Is Nothing Then
             'Create Settings subkey
             My.Computer.Registry.CurrentUser.CreateSubKey("Software\Fabrikam Labs\" & _
-            My.Application.Info.Title & "\Settings")
+            My.Application.Info.Title & "\Settings").Close()
             'Populate object
             xS.RegSettings = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Fabrikam Labs\" & _
                                 My.Application.Info.Title & "\Settings", True)
@@ -30,7 +30,7 @@ Module xLoad
         If xS.RegOptions Is Nothing Then
             'Create Options subkey
             My.Computer.Registry.CurrentUser.CreateSubKey("Software\Fabrikam Labs\" & _
-            My.Application.Info.Title & "\Options")
+            My.Application.Info.Title & "\Options").Close()
             'Populate object
             xS.RegOptions = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Fabrikam Labs\" & _
                                 My.Application.Info.Title & "\Options", True)

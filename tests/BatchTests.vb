@@ -51,6 +51,23 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub Cancel_WhileTheLastVehicleIsEdited_KeepsTheFinishedPass()
+        OnUi(Sub()
+                 StartWithBothSelected(III_Line)
+                 Dim f As New frmEdit_III_Handling_Batch
+                 f.Show()
+                 f.cmbMode.SelectedItem = "Multiply Values"
+                 f.Mass.Text = "2"
+                 AddHandler f.lblStatus.TextChanged, Sub() If f.lblStatus.Text.StartsWith("Editing vehicle 2 of 2") Then f.tsbCancel.PerformClick()
+                 Answer("Yes")
+                 f.tsbSave.PerformClick()
+                 AssertMassDoubled(xD.dbHandlingIII.dtImage)
+                 Assert.Null(xD.dbHandlingIII.dtImage.GetChanges)
+                 Assert.True(xDeclare.xS.FileChanged)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Apply_RefusesALetterWithoutAsking()
         OnUi(Sub()
                  StartWithBothSelected(III_Line)

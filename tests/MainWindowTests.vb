@@ -84,11 +84,18 @@ Public Class MainWindowTests
                  Assert.Equal(III_Line, File.ReadAllLines(Path.ChangeExtension(cfg, ".bak"))(0))
                  Assert.False(main.mnuSaveChanges.Enabled)
                  edit("2000.0")
-                 Answer("Cancel", "Cancel", "Yes")
+                 Answer("Cancel", "Cancel")
                  main.mnuCloseDatabase.PerformClick()
                  Assert.True(xDeclare.xS.FileOpen)
                  main.mnuExit.PerformClick()
                  Assert.False(main.IsDisposed)
+                 ' Yes, but the save fails (the folder is gone): the window stays open with the edit.
+                 Directory.Move(game, game & ".away")
+                 Answer("Yes", "OK")
+                 main.mnuExit.PerformClick()
+                 Assert.False(main.IsDisposed)
+                 Directory.Move(game & ".away", game)
+                 Answer("Yes")
                  main.mnuExit.PerformClick()
                  Assert.True(main.IsDisposed)
                  Assert.Equal(III_Line.Replace("1700.0", "2000.0"), File.ReadAllLines(cfg)(0))
@@ -110,6 +117,10 @@ Public Class MainWindowTests
                                                      End Sub)
                  main.mnuAbout.PerformClick()
                  Assert.Equal(MyProject.Application.Info.Title, title)
+                 ' The program's exit (as a shutdown) closes the original data window instead of hiding it.
+                 Dim quit As New ComponentModel.CancelEventArgs
+                 System.Windows.Forms.Application.Exit(quit)
+                 Assert.False(quit.Cancel)
              End Sub)
     End Sub
 

@@ -11,6 +11,8 @@ Public Class PlayTests
                  Dim main As frmMain = StartProgram(game)
                  Dim programs As DataTable = xDeclare.xD.dbStartupPrograms.dtStartupPrograms_III
                  programs.Clear()
+                 ' A row without its shell-execute choice is skipped with a message; the next still runs.
+                 programs.Rows.Add(Nothing, -1, "Broken", Path.Combine(game, "first.exe"), Nothing, "", Nothing, 0)
                  programs.Rows.Add(Nothing, 0, "First", Path.Combine(game, "first.exe"), Path.Combine(game, "data"), "", True, 0)
                  main.tsbMode.PerformClick()
                  Dim record As String = Path.Combine(game, "started.txt")

@@ -1,46 +1,59 @@
 Imports GTA_Setting_Manager.My
 
 Public Class SavedSettingsTests
-    ''' <summary>The saved settings as the .veh file beside the program holds them.</summary>
-    Private Shared Function Kept() As DataTable
-        Dim t As DataTable = xDeclare.xD.dbSavedSettingsIII.dtVehicles.Clone
-        t.ReadXml(Path.Combine(MyProject.Application.Info.DirectoryPath, "GTA3 Settings.veh"))
+    ''' <summary>The saved settings as the edition's .veh file beside the program holds them.</summary>
+    Private Shared Function Kept(ByVal edition As String) As DataTable
+        Dim d As xDeclare.Application_Data = xDeclare.xD
+        Dim t As DataTable = If(edition = "III", d.dbSavedSettingsIII.dtVehicles, If(edition = "VC", d.dbSavedSettingsVC.dtVehicles, d.dbSavedSettingsSA.dtVehicles)).Clone
+        t.ReadXml(Path.Combine(MyProject.Application.Info.DirectoryPath, If(edition = "III", "GTA3", "GTA" & edition) & " Settings.veh"))
         Return t
     End Function
 
-    <Fact>
-    Public Sub Editor_SavesReplacesLoadsAndDeletesANamedSetting_KeptInTheVehFile()
+    ''' <summary>The setting's name holds an apostrophe, which each row filter must quote.</summary>
+    <Theory>
+    <InlineData("III", III_Line)>
+    <InlineData("VC", VC_Line)>
+    <InlineData("SA", SATests.SA_Line)>
+    Public Sub Editor_SavesReplacesLoadsAndDeletesANamedSetting_KeptInTheVehFile(ByVal edition As String, ByVal line As String)
         OnUi(Sub()
-                 Dim main As frmMain = StartProgram(MakeGame(III_Line))
+                 Answer("OK")
+                 Dim main As frmMain = StartProgram(MakeGame(line))
                  main.lstVehicleData.Items(0).Selected = True
-                 Dim ed As frmEdit_III_Handling = MyProject.Forms.frmEdit_III_Handling
+                 Dim f As MyProject.MyForms = MyProject.Forms
+                 Dim ed As Object = If(edition = "III", f.frmEdit_III_Handling, If(edition = "VC", CType(f.frmEdit_VC_Handling, Form), f.frmEdit_SA_Handling))
+                 Dim kept = Function() SavedSettingsTests.Kept(edition)
+                 ' The editor's controls and menu items, by name (they are Friend, out of late binding's reach).
+                 Dim c = Function(name As String) ed.GetType.GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ed)
                  WhenReady(Function() ed.Visible, Sub()
-                                                      ed.Mass.Text = "1800"
-                                                      ed.mnuSaveSettings.PerformClick()
-                                                      ed.SettingName.Text = "Heavy"
-                                                      ed.btnSaveSettings.PerformClick()
-                                                      Assert.Equal(1800.0, Kept.Select("SettingName = 'Heavy'")(0)("Mass"))
-                                                      ' Going back to a value leaves the settings list, which closes it.
-                                                      ed.Mass.Focus()
-                                                      Application.DoEvents()
-                                                      ed.Mass.Text = "1900"
-                                                      ed.mnuSettings.PerformClick()
-                                                      ed.lstSettings.FindItemWithText("Heavy").Selected = True
-                                                      ed.mnuSettings_Replace.PerformClick()
-                                                      Assert.True(ed.btnSaveSettings.Visible)
-                                                      ed.SettingDescription.Text = "heavier"
-                                                      ed.btnSaveSettings.PerformClick()
-                                                      Assert.Equal(1900.0, Kept.Select("SettingName = 'Heavy' AND SettingDescription = 'heavier'")(0)("Mass"))
-                                                      ed.cmbSettings.SelectedItem = "Default"
-                                                      Assert.Equal("1700", ed.Mass.Text)
-                                                      ed.cmbSettings.SelectedItem = "Heavy"
-                                                      Assert.Equal("1900", ed.Mass.Text)
-                                                      ed.lstSettings.FindItemWithText("Heavy").Selected = True
+                                                      c("Mass").Text = "1800"
+                                                      c("mnuSaveSettings").PerformClick()
+                                                      c("SettingName").Text = "Bob's"
+                                                      c("btnSaveSettings").PerformClick()
+                                                      Assert.Equal(1800.0, kept().Select("SettingName = 'Bob''s'")(0)("Mass"))
+                                                      c("tsbSave").PerformClick()
+                                                  End Sub)
+                 main.tsbEdit.PerformClick()
+                 ' Opened again, the editor finds the saved setting its values match: Bob's, not Default.
+                 WhenReady(Function() ed.Visible, Sub()
+                                                      Assert.Equal("Bob's", c("cmbSettings").Text)
+                                                      c("Mass").Text = "1900"
+                                                      c("mnuSettings").PerformClick()
+                                                      c("lstSettings").FindItemWithText("Bob's").Selected = True
+                                                      c("mnuSettings_Replace").PerformClick()
+                                                      Assert.True(c("btnSaveSettings").Visible)
+                                                      c("SettingDescription").Text = "heavier"
+                                                      c("btnSaveSettings").PerformClick()
+                                                      Assert.Equal(1900.0, kept().Select("SettingName = 'Bob''s' AND SettingDescription = 'heavier'")(0)("Mass"))
+                                                      c("cmbSettings").SelectedItem = "Default"
+                                                      Assert.Equal("1700", c("Mass").Text)
+                                                      c("cmbSettings").SelectedItem = "Bob's"
+                                                      Assert.Equal("1900", c("Mass").Text)
+                                                      c("lstSettings").FindItemWithText("Bob's").Selected = True
                                                       Answer("Yes")
-                                                      ed.mnuSettings_Delete.PerformClick()
-                                                      Assert.Empty(Kept.Select("SettingName = 'Heavy'"))
-                                                      Assert.Single(Kept.Select("SettingName = 'Default'"))
-                                                      ed.tsbCancel.PerformClick()
+                                                      c("mnuSettings_Delete").PerformClick()
+                                                      Assert.Empty(kept().Select("SettingName = 'Bob''s'"))
+                                                      Assert.Single(kept().Select("SettingName = 'Default'"))
+                                                      c("tsbCancel").PerformClick()
                                                   End Sub)
                  main.tsbEdit.PerformClick()
              End Sub)

@@ -2,7 +2,8 @@ Public Class StartTests
     <Fact>
     Public Sub Start_ReopensTheRememberedFolderIntoTheList()
         OnUi(Sub()
-                 Dim game As String = MakeGame("; a comment", III_Line, III_Line.Replace("LANDSTAL", "IDAHO"))
+                 ' A blank line is no vehicle: it stays in the file as it is.
+                 Dim game As String = MakeGame("; a comment", III_Line, "", III_Line.Replace("LANDSTAL", "IDAHO"))
                  Answer("OK")
                  Dim main As frmMain = StartProgram(game)
                  Assert.Equal(2, main.lstVehicleData.Items.Count)

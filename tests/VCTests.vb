@@ -5,7 +5,7 @@ Public Class VCTests
     Public Sub Open_DetectsVC_AndListsItsVehicles()
         OnUi(Sub()
                  Answer("OK")
-                 Dim main As frmMain = StartProgram(MakeGame("; a comment", VC_Line, VC_Line.Replace("LANDSTAL", "IDAHO"), "; the letter A identifies this line", "% BOAT 1 2 3"))
+                 Dim main As frmMain = StartProgram(MakeGame("; a comment", VC_Line, "", VC_Line.Replace("LANDSTAL", "IDAHO"), "; the letter A identifies this line", "% BOAT 1 2 3"))
                  Assert.Equal("GTA Vice City", main.tsbMode.Text)
                  Assert.Equal(2, main.lstVehicleData.Items.Count)
                  Assert.Equal("4WD", main.lstVehicleData.FindItemWithText("IDAHO").SubItems("DriveType").Text)
