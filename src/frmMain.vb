@@ -994,10 +994,8 @@ SaveError:
 
             ' The first marked row is selected; the callers then sort the marked rows to the top.
             For Each itm In List.Items
-                If itm.ForeColor = Color.Blue Then Exit For
+                If itm.ForeColor = Color.Blue Then itm.Selected = True : itm.EnsureVisible() : Exit For
             Next
-            itm.Selected = True
-            itm.EnsureVisible()
 
             If Results = 1 Then
                 lblResults.Text = " 1 Result"
