@@ -4,14 +4,13 @@ Imports Microsoft.VisualBasic.FileIO.TextFieldParser
 
 Partial Module xF
 
-#Region "xD.dbHandlingIII"
+#Region "xD.dbHandlingSA"
 
     ''' <summary>
     ''' Builds the tab-separated line for one vehicle from Row. It replaces the matching line in the
     ''' SA file image, so all other lines keep their place.
     ''' </summary>
     Public Sub SaveVehicleSettings_ToImage_SA(ByRef Vehicle As ListViewItem, ByRef Row As DataRow)
-        Dim dtIII As DataTable = xD.dbHandlingSA.dtAllVehicles
         Dim strRow As String = ""
         Dim blFound As Boolean = False
 
@@ -69,8 +68,7 @@ Partial Module xF
         For i As Integer = 0 To xD.dbHandlingSA.dtImage.Rows.Count - 1
             Dim strImageLine As String = xD.dbHandlingSA.dtImage.Rows(i).Item(0)
             If strImageLine.Contains(";") Then Continue For
-            Dim ImageHandlingID As String = Parse_SA_HandlingID(strImageLine)
-            If ImageHandlingID = Vehicle.Text Then
+            If Parse_SA_HandlingID(strImageLine) = Vehicle.Text Then
                 xD.dbHandlingSA.dtImage.Rows(i).Item(0) = strRow
                 blFound = True
                 Exit For

@@ -1,5 +1,5 @@
 Partial Module xF
-    ' Vice City Flags
+    ' GTA III Flags
     Public Sub Load_Flags_III(ByVal strFlags As String, ByRef List As ListView)
         ' Ticks the sixteen flag items from a hex string. The rightmost digit is the first group
         ' of four, and each digit's bits 1, 2, 4 and 8 map to one item of that group in turn.
@@ -15,7 +15,7 @@ Partial Module xF
 
         Dim Position As Integer
         Dim Digit As String
-        Dim Flag As Decimal
+        Dim DigitValue As Decimal
 
         ' Col counts digits from the right. For "4A21", Col 1 reads "1" (1G_BOOST), Col 2 reads
         ' "2" (IS_VAN), Col 3 reads "A" = 10 (TAILGATE_BOOT and NONPLAYER_STABILISER) and Col 4
@@ -25,12 +25,12 @@ Partial Module xF
             Digit = Mid(strFlags, Position, 1)
             ' A character outside 0-9 and A-F makes this conversion throw, and nothing in this
             ' routine catches it.
-            Flag = CDec("&H" & Digit)
+            DigitValue = CDec("&H" & Digit)
 
             ' Crazy logic-free checker
-            If Flag = 0 Then
+            If DigitValue = 0 Then
                 ' Each branch sets all four items of one group and ticks those whose bit is
-                ' present in Flag. A fifth digit or beyond matches no Case and is ignored.
+                ' present in DigitValue. A fifth digit or beyond matches no Case and is ignored.
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = False
@@ -53,7 +53,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = False
                         List.Items("HALOGEN_LIGHTS").Checked = False
                 End Select
-            ElseIf Flag = 1 Then
+            ElseIf DigitValue = 1 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = True
@@ -76,7 +76,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = False
                         List.Items("HALOGEN_LIGHTS").Checked = False
                 End Select
-            ElseIf Flag = 2 Then
+            ElseIf DigitValue = 2 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = False
@@ -99,7 +99,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = False
                         List.Items("HALOGEN_LIGHTS").Checked = False
                 End Select
-            ElseIf Flag = 3 Then
+            ElseIf DigitValue = 3 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = True
@@ -122,7 +122,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = False
                         List.Items("HALOGEN_LIGHTS").Checked = False
                 End Select
-            ElseIf Flag = 4 Then
+            ElseIf DigitValue = 4 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = False
@@ -145,7 +145,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = True
                         List.Items("HALOGEN_LIGHTS").Checked = False
                 End Select
-            ElseIf Flag = 5 Then
+            ElseIf DigitValue = 5 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = True
@@ -168,7 +168,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = True
                         List.Items("HALOGEN_LIGHTS").Checked = False
                 End Select
-            ElseIf Flag = 6 Then
+            ElseIf DigitValue = 6 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = False
@@ -191,7 +191,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = True
                         List.Items("HALOGEN_LIGHTS").Checked = False
                 End Select
-            ElseIf Flag = 7 Then
+            ElseIf DigitValue = 7 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = True
@@ -214,7 +214,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = True
                         List.Items("HALOGEN_LIGHTS").Checked = False
                 End Select
-            ElseIf Flag = 8 Then
+            ElseIf DigitValue = 8 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = False
@@ -237,7 +237,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = False
                         List.Items("HALOGEN_LIGHTS").Checked = True
                 End Select
-            ElseIf Flag = 9 Then
+            ElseIf DigitValue = 9 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = True
@@ -260,7 +260,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = False
                         List.Items("HALOGEN_LIGHTS").Checked = True
                 End Select
-            ElseIf Flag = 10 Then
+            ElseIf DigitValue = 10 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = False
@@ -283,7 +283,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = False
                         List.Items("HALOGEN_LIGHTS").Checked = True
                 End Select
-            ElseIf Flag = 11 Then
+            ElseIf DigitValue = 11 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = True
@@ -306,7 +306,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = False
                         List.Items("HALOGEN_LIGHTS").Checked = True
                 End Select
-            ElseIf Flag = 12 Then
+            ElseIf DigitValue = 12 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = False
@@ -329,7 +329,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = True
                         List.Items("HALOGEN_LIGHTS").Checked = True
                 End Select
-            ElseIf Flag = 13 Then
+            ElseIf DigitValue = 13 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = True
@@ -352,7 +352,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = True
                         List.Items("HALOGEN_LIGHTS").Checked = True
                 End Select
-            ElseIf Flag = 14 Then
+            ElseIf DigitValue = 14 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = False
@@ -375,7 +375,7 @@ Partial Module xF
                         List.Items("IS_BIG").Checked = True
                         List.Items("HALOGEN_LIGHTS").Checked = True
                 End Select
-            ElseIf Flag = 15 Then
+            ElseIf DigitValue = 15 Then
                 Select Case Col
                     Case 1
                         List.Items("1G_BOOST").Checked = True
@@ -406,7 +406,7 @@ Partial Module xF
     ''' into one hex digit, with the HALOGEN_LIGHTS group leftmost. Like the loader, it needs the
     ''' names set by SetupFlagListIII.
     ''' </summary>
-    Public Function Get_Flags_III(ByRef List As ListView) As String ' Function for returning Vice City style flags to save against the vehicle
+    Public Function Get_Flags_III(ByRef List As ListView) As String ' Function for returning GTA III flags to save against the vehicle
         Dim DigitNo As Integer = 0
         Dim Digit01 As Integer
         Dim Digit02 As Integer
@@ -514,7 +514,7 @@ Partial Module xF
     End Function
 
     ' -----------------
-    ' Vice City Vehicle Data Grid
+    ' GTA III Vehicle Data Grid
     ' -----------------
     Public Sub Build_List_III()
         ' Rebuilds the columns of frmMain.lstVehicleData, one per column of dtAllVehicles in table

@@ -266,10 +266,10 @@ Err_Handler:
 
                 If InStr(strLineofData, ";", CompareMethod.Text) = 0 And Not IsCustom And Verify_VC_Vehicle(strLineofData) Then
                     Dim strEntry As String
-                    Dim geOld() As String = Parse_VC_Vehicle(strLineofData)
+                    Dim strValues() As String = Parse_VC_Vehicle(strLineofData)
                     drData = xD.dbHandlingVC.dtAllVehicles.NewRow
                     i = 0
-                    For Each strEntry In geOld
+                    For Each strEntry In strValues
                         ' Values map to columns by position. Columns whose name contains "Flags"
                         ' are stored uppercased, e.g. "4a0" becomes "4A0".
                         If drData.Table.Columns(i).ColumnName.Contains("Flags") Then
@@ -320,10 +320,10 @@ Err_Handler:
 
                 If InStr(strLineofData, ";", CompareMethod.Text) = 0 And Not IsCustom And Verify_VC_Vehicle(strLineofData) Then
                     Dim strEntry As String
-                    Dim geOld() As String = Parse_VC_Vehicle(strLineofData)
+                    Dim strValues() As String = Parse_VC_Vehicle(strLineofData)
                     drData = tableData.NewRow
                     i = 0
-                    For Each strEntry In geOld
+                    For Each strEntry In strValues
                         drData.Item(i) = strEntry
                         i += 1
                     Next

@@ -9,9 +9,8 @@ Partial Module xF
     ''' ticks 1G_BOOST, NO_DOORS and IS_BIG and leaves every other item unchecked.
     ''' </summary>
     Public Sub Load_Flags_VC(ByVal strFlags As String, ByRef List As ListView)
-        Dim i As Integer = 0, j As Integer = 0
-        Dim strTemp As String
-        Dim m As Integer
+        Dim j As Integer = 0
+        Dim CharPos As Integer
 
         ' Clear every item first. Each digit branch below writes all four items of its own group.
         ' A string shorter than seven digits never reaches the higher groups, though, and items
@@ -26,15 +25,14 @@ Partial Module xF
         ' digit. Leading digits that are absent act as zeros, because their groups stay cleared
         ' from the pass above.
         For j = 1 To strFlags.Length
-            ' Mid is 1-based, so m turns the place j back into a character position. For "4011"
-            ' (length 4), j = 1 gives m = 4, the last "1", and j = 4 gives m = 1, the "4".
-            m = strFlags.Length + 1 - j
-            strTemp = Mid(strFlags, m, 1)
+            ' Mid is 1-based, so CharPos turns the place j back into a character position. For "4011"
+            ' (length 4), j = 1 gives CharPos = 4, the last "1", and j = 4 gives CharPos = 1, the "4".
+            CharPos = strFlags.Length + 1 - j
             ' The "&H" prefix makes the single character parse as a hex digit, so the value is 0
             ' to 15 and every possible result has a branch. A character that is not a hex digit
             ' makes the conversion throw. Groups already handled in this loop then stay set, and
             ' the rest stay cleared.
-            Select Case CDec("&H" & strTemp)
+            Select Case CDec("&H" & Mid(strFlags, CharPos, 1))
                 ' Each value branch sets the four items of the group chosen by j from the value's
                 ' four bits. Bit value 1 is the group's first name, 2 the second, 4 the third and
                 ' 8 the fourth. The names and their order within a group repeat in all sixteen

@@ -8,11 +8,10 @@ Partial Module xF
     ''' fails. Passing Nothing as strFlags fails when its Length is read.
     ''' </summary>
     Public Sub Load_Flags_SA_Model(ByVal strFlags As String, ByRef List As ListView)
-        Dim strHexFlag As String
         Dim intCurrent As Integer
         ' Holds the value of one digit, 0 to 15 for any valid hex character, so the Select below
         ' has a branch for every value that can reach it.
-        Dim DecFlag As Decimal
+        Dim DigitValue As Decimal
 
         'uncheck all
         For intCurrent = 0 To List.Items.Count - 1
@@ -30,21 +29,20 @@ Partial Module xF
             ' Mid$ is 1-based, so position Length + 1 - intCurrent is the rightmost character when
             ' intCurrent is 1. For example, with "1A", intCurrent 1 reads "A" and intCurrent 2
             ' reads "1".
-            strHexFlag = Mid$(strFlags, strFlags.Length + 1 - intCurrent, 1)
             ' The "&H" prefix makes the conversion read the character as hexadecimal, so "A"
             ' becomes 10 and "F" becomes 15. A character that is not a hex digit cannot be
             ' converted and raises an exception. The groups to its right are then already set, and
             ' the rest stay cleared.
-            DecFlag = CDec("&H" & strHexFlag)
+            DigitValue = CDec("&H" & Mid$(strFlags, strFlags.Length + 1 - intCurrent, 1))
 
             ' Each digit is a four-bit pattern. Bit value 1 checks the first option of the group,
             ' 2 the second, 4 the third and 8 the fourth. For example, "1A" checks IS_BUS and
             ' IS_BIG from A (1010) and REVERSE_BONNET from 1. Every branch writes all four options
             ' of its group, so the result for a position never depends on what was set before.
-            Select Case DecFlag
+            Select Case DigitValue
                 ' Zero unchecks every option of the group at this position, including TORNADO_FLAG
                 ' in the ninth position.
-                Case 0 ' 0000 ' Binary Representation of First Digit
+                Case 0 ' 0000
 
                     ' Positions 1 to 8 each drive four options, one per bit. Position 9 drives
                     ' only TORNADO_FLAG, so the other three bits of that digit are not shown in
@@ -96,7 +94,7 @@ Partial Module xF
 
                 ' Value 1 sets only the lowest bit, so only the first option of the group is
                 ' checked.
-                Case 1 ' 0001 ' Binary Representation of First Digit
+                Case 1 ' 0001
 
 
                     Select Case intCurrent
@@ -148,7 +146,7 @@ Partial Module xF
 
                 ' Value 2 sets only the second bit, so only the second option of the group is
                 ' checked.
-                Case 2 ' 0010 ' Binary Representation of First Digit
+                Case 2 ' 0010
 
 
                     Select Case intCurrent
@@ -199,7 +197,7 @@ Partial Module xF
 
                 ' 3 is 2 + 1, so the first and second options are checked and the third and fourth
                 ' are cleared.
-                Case 3 ' 0011 ' Binary Representation of First Digit
+                Case 3 ' 0011
 
                     Select Case intCurrent
                         Case 1
@@ -249,7 +247,7 @@ Partial Module xF
 
                 ' Value 4 sets only the third bit, so only the third option of the group is
                 ' checked. This is the bit that ticks TORNADO_FLAG in the ninth position.
-                Case 4 ' 0100 ' Binary Representation of First Digit
+                Case 4 ' 0100
 
                     Select Case intCurrent
                         Case 1
@@ -299,7 +297,7 @@ Partial Module xF
                     End Select
 
                 ' 5 is 4 + 1, so the first and third options are checked.
-                Case 5 ' 0101 ' Binary Representation of First Digit
+                Case 5 ' 0101
 
 
                     Select Case intCurrent
@@ -348,7 +346,7 @@ Partial Module xF
                     End Select
 
                 ' 6 is 4 + 2, so the second and third options are checked.
-                Case 6 ' 0110 ' Binary Representation of First Digit
+                Case 6 ' 0110
 
 
                     Select Case intCurrent
@@ -398,7 +396,7 @@ Partial Module xF
 
                 ' 7 is 4 + 2 + 1, so the first three options are checked and the fourth is
                 ' cleared.
-                Case 7 ' 0111 ' Binary Representation of First Digit
+                Case 7 ' 0111
 
                     Select Case intCurrent
                         Case 1
@@ -447,7 +445,7 @@ Partial Module xF
 
                 ' Value 8 sets only the highest bit, so only the fourth option of the group is
                 ' checked. For example, "8" in the last position checks IS_BIG alone.
-                Case 8 ' 1000 ' Binary Representation of First Digit
+                Case 8 ' 1000
 
 
                     Select Case intCurrent
@@ -498,7 +496,7 @@ Partial Module xF
                     End Select
 
                 ' 9 is 8 + 1, so the first and fourth options are checked.
-                Case 9 '1001 ' Binary Representation of First Digit
+                Case 9 '1001
 
                     Select Case intCurrent
                         Case 1
@@ -548,7 +546,7 @@ Partial Module xF
 
                 ' 10 is 8 + 2, so the second and fourth options are checked. For example, "A" in
                 ' the last position checks IS_BUS and IS_BIG.
-                Case 10 ' 1010 ' Binary Representation of First Digit
+                Case 10 ' 1010
 
                     Select Case intCurrent
                         Case 1
@@ -597,7 +595,7 @@ Partial Module xF
                     End Select
 
                 ' 11 is 8 + 2 + 1, so every option but the third is checked.
-                Case 11 ' 1011 ' Binary Representation of First Digit
+                Case 11 ' 1011
 
                     Select Case intCurrent
                         Case 1
@@ -647,7 +645,7 @@ Partial Module xF
 
                 ' 12 is 8 + 4, so the third and fourth options are checked and the first two are
                 ' cleared.
-                Case 12 ' 1100 ' Binary Representation of First Digit
+                Case 12 ' 1100
 
                     Select Case intCurrent
                         Case 1
@@ -696,7 +694,7 @@ Partial Module xF
                     End Select
 
                 ' 13 is 8 + 4 + 1, so every option but the second is checked.
-                Case 13 ' 1101 ' Binary Representation of First Digit
+                Case 13 ' 1101
 
                     Select Case intCurrent
                         Case 1
@@ -744,7 +742,7 @@ Partial Module xF
                     End Select
 
                 ' 14 is 8 + 4 + 2, so every option but the first is checked.
-                Case 14 ' 1110 ' Binary Representation of First Digit
+                Case 14 ' 1110
 
                     Select Case intCurrent
                         Case 1
@@ -793,7 +791,7 @@ Partial Module xF
 
                 ' 15 sets all four bits, so every option of the group is checked, and TORNADO_FLAG
                 ' is checked in the ninth position.
-                Case 15 ' 1111 ' Binary Representation of First Digit
+                Case 15 ' 1111
 
                     Select Case intCurrent
                         Case 1

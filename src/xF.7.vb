@@ -8,32 +8,29 @@ Partial Module xF
     ''' NOS_INST is &amp;H80000 and SWINGING_CHASSIS is &amp;H10000000.
     ''' </summary>
     Public Sub Load_Flags_SA_Handling(ByVal strFlags As String, ByRef List As ListView)
-        Dim m, j As Integer
-        Dim first As Decimal
-        Dim strFirst As String
-        Dim z As Integer
+        Dim j As Integer
+        Dim DigitValue As Decimal
+        Dim CharPos As Integer
 
         j = 0
-        m = 0
 
         ' j is the digit's position counted from the right, so 1 is the least significant digit.
         ' An empty string skips the loop and leaves the list unchanged.
         For j = 1 To strFlags.Length
             ' This mirrors j so the string is read right to left; Mid is 1-based. For "1A" (length
-            ' 2), j = 1 gives z = 2 and reads "A", then j = 2 gives z = 1 and reads "1".
-            z = strFlags.Length + 1 - j
-            strFirst = Mid(strFlags, z, 1)
-            ' The "&H" prefix makes CDec read the single character as a hexadecimal literal. first
+            ' 2), j = 1 gives CharPos = 2 and reads "A", then j = 2 gives CharPos = 1 and reads "1".
+            CharPos = strFlags.Length + 1 - j
+            ' The "&H" prefix makes CDec read the single character as a hexadecimal literal. DigitValue
             ' is therefore a whole number from 0 to 15, and each of those values has its own
             ' branch below. A character that is not a hex digit makes this conversion throw, and
             ' positions not yet visited are left as they were.
-            first = CDec("&H" & strFirst)
+            DigitValue = CDec("&H" & Mid(strFlags, CharPos, 1))
 
             ' Each branch sets every item of the current position to True or False. The outcome
             ' for a position therefore depends only on its own digit, never on the ticks it had
             ' before. Any branch that is added or edited has to keep writing all items of each
             ' position, or stale ticks will survive.
-            If first = 0 Then
+            If DigitValue = 0 Then
                 ' Positions 1 to 6 have four items each, position 7 has three and position 8 has
                 ' one. The per-position name lists must stay the same across all sixteen value
                 ' branches.
@@ -93,7 +90,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = False
                 End Select
-            ElseIf first = 1 Then
+            ElseIf DigitValue = 1 Then
                 ' Value 1 sets only bit 1, so at each position only the first name is ticked.
                 Select Case j
                     Case 1
@@ -133,7 +130,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = True
                 End Select
-            ElseIf first = 2 Then
+            ElseIf DigitValue = 2 Then
                 ' Value 2 sets only bit 2, so the second name is ticked. Position 8 has no item
                 ' for bit 2, so there it clears SWINGING_CHASSIS.
                 Select Case j
@@ -174,7 +171,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = False
                 End Select
-            ElseIf first = 3 Then
+            ElseIf DigitValue = 3 Then
                 ' Value 3 is 1 + 2, so the first two names are ticked.
                 Select Case j
                     Case 1
@@ -214,7 +211,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = True
                 End Select
-            ElseIf first = 4 Then
+            ElseIf DigitValue = 4 Then
                 ' Value 4 sets only bit 4, so the third name is ticked. Position 8 has no item for
                 ' bit 4, so SWINGING_CHASSIS is cleared.
                 Select Case j
@@ -255,7 +252,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = False
                 End Select
-            ElseIf first = 5 Then
+            ElseIf DigitValue = 5 Then
                 ' Value 5 is 4 + 1, so the first and third names are ticked.
                 Select Case j
                     Case 1
@@ -295,7 +292,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = True
                 End Select
-            ElseIf first = 6 Then
+            ElseIf DigitValue = 6 Then
                 ' Value 6 is 4 + 2, so the second and third names are ticked.
                 Select Case j
                     Case 1
@@ -335,7 +332,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = False
                 End Select
-            ElseIf first = 7 Then
+            ElseIf DigitValue = 7 Then
                 ' Value 7 is 4 + 2 + 1, so every item except the bit-8 one is ticked. Position 7
                 ' has no bit-8 item, so all three of its items are ticked.
                 Select Case j
@@ -376,7 +373,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = True
                 End Select
-            ElseIf first = 8 Then
+            ElseIf DigitValue = 8 Then
                 ' Value 8 sets only bit 8, so the fourth name at positions 1 to 6 is ticked.
                 ' Positions 7 and 8 have no bit-8 item, so every item there is cleared.
                 Select Case j
@@ -417,7 +414,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = False
                 End Select
-            ElseIf first = 9 Then
+            ElseIf DigitValue = 9 Then
                 ' Value 9 is 8 + 1, so the first and fourth names are ticked. At positions 7 and 8
                 ' it acts like value 1.
                 Select Case j
@@ -458,7 +455,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = True
                 End Select
-            ElseIf first = 10 Then
+            ElseIf DigitValue = 10 Then
                 ' Value 10 (A) is 8 + 2. At positions 7 and 8 it acts like value 2.
                 Select Case j
                     Case 1
@@ -498,7 +495,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = False
                 End Select
-            ElseIf first = 11 Then
+            ElseIf DigitValue = 11 Then
                 ' Value 11 (B) is 8 + 2 + 1. At positions 7 and 8 it acts like value 3.
                 Select Case j
                     Case 1
@@ -538,7 +535,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = True
                 End Select
-            ElseIf first = 12 Then
+            ElseIf DigitValue = 12 Then
                 ' Value 12 (C) is 8 + 4. At positions 7 and 8 it acts like value 4.
                 Select Case j
                     Case 1
@@ -578,7 +575,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = False
                 End Select
-            ElseIf first = 13 Then
+            ElseIf DigitValue = 13 Then
                 ' Value 13 (D) is 8 + 4 + 1. At positions 7 and 8 it acts like value 5.
                 Select Case j
                     Case 1
@@ -618,7 +615,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = True
                 End Select
-            ElseIf first = 14 Then
+            ElseIf DigitValue = 14 Then
                 ' Value 14 (E) is 8 + 4 + 2. At positions 7 and 8 it acts like value 6.
                 Select Case j
                     Case 1
@@ -658,7 +655,7 @@ Partial Module xF
                     Case 8
                         List.Items("SWINGING_CHASSIS").Checked = False
                 End Select
-            ElseIf first = 15 Then
+            ElseIf DigitValue = 15 Then
                 ' Value 15 (F) sets all four bits, so every item at the position is ticked.
                 Select Case j
                     Case 1

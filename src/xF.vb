@@ -231,51 +231,51 @@ Partial Module xF
         Dim dt As DataTable = xD.dbHandlingIII.dtAllVehicles
         Dim intRow As Integer
 
-        Dim strHandlingID As String = ""
+        Dim strVehicleLine As String = ""
         Dim blnSuccessful As Boolean = False
 
         ' Names under 8 characters are followed by two tabs instead of one. The length is taken
         ' from the list item's text, while the name written comes from the row.
         If Vehicle.Text.Length < 8 Then
-            strHandlingID &= Row("Vehicle") & vbTab
+            strVehicleLine &= Row("Vehicle") & vbTab
         Else
-            strHandlingID &= Row("Vehicle")
+            strVehicleLine &= Row("Vehicle")
         End If
         ' The whole string replaces the image line, so fields must keep the column order of the
         ' III handling lines. "0.0######" always writes at least one decimal and at most seven,
         ' e.g. 1500 becomes "1500.0" and 0.123456789 becomes "0.1234568".
-        strHandlingID &= vbTab & Format(Row("Mass"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("DimX"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("DimY"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("DimZ"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("MassX"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("MassY"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("MassZ"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("Mass"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("DimX"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("DimY"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("DimZ"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("MassX"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("MassY"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("MassZ"), "0.0######")
         ' Written as stored, without the decimal pattern, like the other whole-number fields.
-        strHandlingID &= vbTab & Row("PercentSubmerged")
-        strHandlingID &= vbTab & Format(Row("TractionMultiplier"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("TractionLoss"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("TractionBias"), "0.0######")
-        strHandlingID &= vbTab & Row("Gears")
-        strHandlingID &= vbTab & Format(Row("MaximumVelocity"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("EngineAcceleration"), "0.0######")
-        strHandlingID &= vbTab & Row("DriveType")
-        strHandlingID &= vbTab & Row("EngineType")
-        strHandlingID &= vbTab & Format(Row("BrakeDeceleration"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("BrakeBias"), "0.0######")
-        strHandlingID &= vbTab & Row("ABS")
-        strHandlingID &= vbTab & Format(Row("SteeringLock"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SuspensionForceLevel"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SuspensionDampingLevel"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SeatOffsetDistance"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("CollisionDamageMultiplier"), "0.0######")
-        strHandlingID &= vbTab & Row("MonetaryValue")
-        strHandlingID &= vbTab & Format(Row("SuspensionUpperLimit"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SuspensionLowerLimit"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SuspensionBias"), "0.0######")
-        strHandlingID &= vbTab & Row("Flags")
-        strHandlingID &= vbTab & Row("FrontLights")
-        strHandlingID &= vbTab & Row("RearLights")
+        strVehicleLine &= vbTab & Row("PercentSubmerged")
+        strVehicleLine &= vbTab & Format(Row("TractionMultiplier"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("TractionLoss"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("TractionBias"), "0.0######")
+        strVehicleLine &= vbTab & Row("Gears")
+        strVehicleLine &= vbTab & Format(Row("MaximumVelocity"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("EngineAcceleration"), "0.0######")
+        strVehicleLine &= vbTab & Row("DriveType")
+        strVehicleLine &= vbTab & Row("EngineType")
+        strVehicleLine &= vbTab & Format(Row("BrakeDeceleration"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("BrakeBias"), "0.0######")
+        strVehicleLine &= vbTab & Row("ABS")
+        strVehicleLine &= vbTab & Format(Row("SteeringLock"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SuspensionForceLevel"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SuspensionDampingLevel"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SeatOffsetDistance"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("CollisionDamageMultiplier"), "0.0######")
+        strVehicleLine &= vbTab & Row("MonetaryValue")
+        strVehicleLine &= vbTab & Format(Row("SuspensionUpperLimit"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SuspensionLowerLimit"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SuspensionBias"), "0.0######")
+        strVehicleLine &= vbTab & Row("Flags")
+        strVehicleLine &= vbTab & Row("FrontLights")
+        strVehicleLine &= vbTab & Row("RearLights")
 
         ' Save info to data table
         For intRow = 0 To xD.dbHandlingIII.dtImage.Rows.Count - 1
@@ -285,14 +285,11 @@ Partial Module xF
             ' vehicle line with a trailing comment is never matched.
             If strCurHandling.Contains(";") Then Continue For
 
-            ' Read HandlingID from current row
-            Dim strCurHandlingID As String = Parse_III_HandlingID(strCurHandling)
-
             ' Only the first line whose parsed ID equals the list item's text is replaced.
-            If strCurHandlingID = Vehicle.Text Then
+            If Parse_III_HandlingID(strCurHandling) = Vehicle.Text Then
 
                 ' Update info
-                xD.dbHandlingIII.dtImage.Rows(intRow).Item(0) = strHandlingID
+                xD.dbHandlingIII.dtImage.Rows(intRow).Item(0) = strVehicleLine
                 blnSuccessful = True
                 Exit For
             End If
@@ -308,48 +305,48 @@ Partial Module xF
         Dim dt As DataTable = xD.dbHandlingVC.dtAllVehicles
         Dim intRow As Integer
 
-        Dim strHandlingID As String = ""
+        Dim strVehicleLine As String = ""
         Dim blnSuccessful As Boolean = False
 
         If Vehicle.Text.Length < 8 Then
-            strHandlingID &= Row("Vehicle") & vbTab
+            strVehicleLine &= Row("Vehicle") & vbTab
         Else
-            strHandlingID &= Row("Vehicle")
+            strVehicleLine &= Row("Vehicle")
         End If
-        strHandlingID &= vbTab & Format(Row("Mass"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("DimX"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("DimY"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("DimZ"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("MassX"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("MassY"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("MassZ"), "0.0######")
-        strHandlingID &= vbTab & Row("PercentSubmerged")
-        strHandlingID &= vbTab & Format(Row("TractionMultiplier"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("TractionLoss"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("TractionBias"), "0.0######")
-        strHandlingID &= vbTab & Row("Gears")
-        strHandlingID &= vbTab & Format(Row("MaximumVelocity"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("EngineAcceleration"), "0.0######")
-        strHandlingID &= vbTab & Row("DriveType")
-        strHandlingID &= vbTab & Row("EngineType")
-        strHandlingID &= vbTab & Format(Row("BrakeDeceleration"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("BrakeBias"), "0.0######")
-        strHandlingID &= vbTab & Row("ABS")
-        strHandlingID &= vbTab & Format(Row("SteeringLock"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SuspensionForceLevel"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SuspensionDampingLevel"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SeatOffsetDistance"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("CollisionDamageMultiplier"), "0.0######")
-        strHandlingID &= vbTab & Row("MonetaryValue")
-        strHandlingID &= vbTab & Format(Row("SuspensionUpperLimit"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SuspensionLowerLimit"), "0.0######")
-        strHandlingID &= vbTab & Format(Row("SuspensionBias"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("Mass"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("DimX"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("DimY"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("DimZ"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("MassX"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("MassY"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("MassZ"), "0.0######")
+        strVehicleLine &= vbTab & Row("PercentSubmerged")
+        strVehicleLine &= vbTab & Format(Row("TractionMultiplier"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("TractionLoss"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("TractionBias"), "0.0######")
+        strVehicleLine &= vbTab & Row("Gears")
+        strVehicleLine &= vbTab & Format(Row("MaximumVelocity"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("EngineAcceleration"), "0.0######")
+        strVehicleLine &= vbTab & Row("DriveType")
+        strVehicleLine &= vbTab & Row("EngineType")
+        strVehicleLine &= vbTab & Format(Row("BrakeDeceleration"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("BrakeBias"), "0.0######")
+        strVehicleLine &= vbTab & Row("ABS")
+        strVehicleLine &= vbTab & Format(Row("SteeringLock"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SuspensionForceLevel"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SuspensionDampingLevel"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SeatOffsetDistance"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("CollisionDamageMultiplier"), "0.0######")
+        strVehicleLine &= vbTab & Row("MonetaryValue")
+        strVehicleLine &= vbTab & Format(Row("SuspensionUpperLimit"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SuspensionLowerLimit"), "0.0######")
+        strVehicleLine &= vbTab & Format(Row("SuspensionBias"), "0.0######")
         ' VC lines carry SuspensionAntidiveMultiplier between SuspensionBias and Flags, the one
         ' field the III line lacks.
-        strHandlingID &= vbTab & Format(Row("SuspensionAntidiveMultiplier"), "0.0######")
-        strHandlingID &= vbTab & Row("Flags")
-        strHandlingID &= vbTab & Row("FrontLights")
-        strHandlingID &= vbTab & Row("RearLights")
+        strVehicleLine &= vbTab & Format(Row("SuspensionAntidiveMultiplier"), "0.0######")
+        strVehicleLine &= vbTab & Row("Flags")
+        strVehicleLine &= vbTab & Row("FrontLights")
+        strVehicleLine &= vbTab & Row("RearLights")
 
         ' Save info to data table
         For intRow = 0 To xD.dbHandlingVC.dtImage.Rows.Count - 1
@@ -359,13 +356,10 @@ Partial Module xF
             ' comment is never matched.
             If strCurHandling.Contains(";") Then Continue For
 
-            ' Read HandlingID from current row
-            Dim strCurHandlingID As String = Parse_VC_HandlingID(strCurHandling)
-
-            If strCurHandlingID = Vehicle.Text Then
+            If Parse_VC_HandlingID(strCurHandling) = Vehicle.Text Then
 
                 ' Update info
-                xD.dbHandlingVC.dtImage.Rows(intRow).Item(0) = strHandlingID
+                xD.dbHandlingVC.dtImage.Rows(intRow).Item(0) = strVehicleLine
                 blnSuccessful = True
                 Exit For
             End If

@@ -6,8 +6,8 @@ Partial Module xF
 
         Dim dr As DataRow
         Dim i As Integer
-        Dim Columns() As String
-        Dim column As String
+        Dim strValues() As String
+        Dim strValue As String
         Dim FoundComment As Boolean = False
 
         xD.dbOriginalDataSA.dtHandling_VehicleData.Rows.Clear()
@@ -26,11 +26,11 @@ Partial Module xF
                     ' Any line containing a semicolon anywhere is skipped, and so is a blank one.
                     If InStr(line_Text, ";") = 0 And FoundComment = False And Parse_SA_Vehicle(line_Text).Length > 0 Then
 
-                        Columns = Parse_SA_Vehicle(line_Text)
+                        strValues = Parse_SA_Vehicle(line_Text)
                         dr = .NewRow
                         i = 0
-                        For Each column In Columns
-                            dr(i) = column
+                        For Each strValue In strValues
+                            dr(i) = strValue
                             i = i + 1
                         Next
 
