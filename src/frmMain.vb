@@ -27,7 +27,7 @@ Public Class frmMain
         pbSize = Me.Size
         pbResizeFromCenter = False
 
-        'is form closer to center than a full screen width or height
+        'is form (nearly) centered on the screen
         If (Me.Left >= (My.Computer.Screen.WorkingArea.Width - Me.Width) * 0.5 - 50 And Me.Left <= (My.Computer.Screen.WorkingArea.Width - Me.Width) * 0.5 + 50) And _
             (Me.Top >= (My.Computer.Screen.WorkingArea.Height - Me.Height) * 0.5 - 23 And Me.Top <= (My.Computer.Screen.WorkingArea.Height - Me.Height) * 0.5 + 33) Then
             pbResizeFromCenter = True
@@ -229,7 +229,7 @@ Public Class frmMain
         'check if database already exist
 
         If xF.ValidateDatabase_GTAStartupPrograms(strFile) = False Then
-            'database does not yet exist
+            'database is missing or not valid
             Select Case xDeclare.xS.Mode
                 Case GTAMode.III
                     xDeclare.xD.dbStartupPrograms.dtStartupPrograms_III = frmStartupPrograms.CreateDatabase_GTAStartupPrograms(strFile)
@@ -402,12 +402,12 @@ Public Class frmMain
         End Select
         'go ahead and open the database
         Try
-            Dim GetPath As String = ""
+            Dim RegistryFolder As String = ""
             Try
                 ' Takes the parent of the parent of the registry's quoted ExePath. Example:
                 ' "C:\Games\GTA San Andreas\gta_sa.exe" gives "C:\Games". A missing value yields
                 ' "", and any exception from that is swallowed.
-                GetPath = My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.GetParentPath(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Rockstar Games\GTA San Andreas\Installation\", "ExePath", "").ToString.Trim(""""c)))
+                RegistryFolder = My.Computer.FileSystem.GetParentPath(My.Computer.FileSystem.GetParentPath(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Rockstar Games\GTA San Andreas\Installation\", "ExePath", "").ToString.Trim(""""c)))
             Catch ex As Exception
 
             End Try
@@ -418,8 +418,8 @@ Public Class frmMain
                 FolderBrowser.SelectedPath = xDeclare.xD.dirGTA
             ElseIf My.Computer.FileSystem.DirectoryExists(xDeclare.xS.RegSettings.GetValue("CurrentFolder")) = True Then
                 FolderBrowser.SelectedPath = xDeclare.xS.RegSettings.GetValue("CurrentFolder")
-            ElseIf My.Computer.FileSystem.DirectoryExists(GetPath) = True Then
-                FolderBrowser.SelectedPath = GetPath
+            ElseIf My.Computer.FileSystem.DirectoryExists(RegistryFolder) = True Then
+                FolderBrowser.SelectedPath = RegistryFolder
             Else
                 FolderBrowser.SelectedPath = My.Computer.FileSystem.SpecialDirectories.ProgramFiles
             End If
@@ -623,12 +623,12 @@ SaveError:
         'yes - save changes and play
         'no - play and leave unsaved
 
-        Dim SaveEnabled As Boolean = True
+        Dim AskRunConfirmation As Boolean = True
 
-        ' SaveEnabled is False once the save-before-playing question was asked. That answer then
+        ' AskRunConfirmation is False once the save-before-playing question was asked. That answer then
         ' stands in for the run confirmation below.
         If xDeclare.xS.FileOpen And xDeclare.xS.FileChanged = True Then
-            SaveEnabled = False
+            AskRunConfirmation = False
             Select Case xF.Ask_SaveGTABeforePlaying
                 Case MsgBoxResult.Yes 'save changes
                     mnuSaveChanges_Click(Me, Nothing)
@@ -646,7 +646,7 @@ SaveError:
         End If
 
         If My.Computer.FileSystem.FileExists(xDeclare.xD.GTAexe) Then
-            If SaveEnabled = True Then
+            If AskRunConfirmation = True Then
                 If xF.Ask_RunGTA = MsgBoxResult.No Then Exit Sub
             End If
 
@@ -707,10 +707,8 @@ SaveError:
         lblStatus.Visible = PB1.Visible
     End Sub
     Private Sub Timer_Memory_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer_Memory.Tick
-        Dim p As Process = Process.GetCurrentProcess()
-        Dim memAlloc As Long = p.WorkingSet64
         ' Working set in KB. Example: 52,428,800 bytes shows "51,200 K".
-        lblMemory.Text = "Memory Allocation: " & Format(memAlloc / 1024, "###,###") & " K"
+        lblMemory.Text = "Memory Allocation: " & Format(Process.GetCurrentProcess().WorkingSet64 / 1024, "###,###") & " K"
         SB1.Update()
     End Sub
 #End Region
@@ -750,15 +748,12 @@ SaveError:
         End If
 
         ' The column and order are stored so search and reload re-sort the same way.
-        Dim lvwColumnSorter As ListViewItemComparer = _
-            New ListViewItemComparer(e.Column, ColumnSortOrder)
-
         Me.LastColumnSort = e.Column
         Me.LastColumnOrder = ColumnSortOrder
 
         ' Replace the current column comparer 
         ' with the new comparer object.
-        Me.lstVehicleData.ListViewItemSorter = lvwColumnSorter
+        Me.lstVehicleData.ListViewItemSorter = New ListViewItemComparer(e.Column, ColumnSortOrder)
         ' Reset the ListView control to be 
         ' managed by the Windows control.
         Me.lstVehicleData.ListViewItemSorter = Nothing
@@ -769,7 +764,7 @@ SaveError:
     ''' <summary>
     ''' Activating an item, by double-click or Enter, acts as the Edit button.
     ''' </summary>
-    Private Sub ListView1_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstVehicleData.ItemActivate
+    Private Sub lstVehicleData_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstVehicleData.ItemActivate
         tsbEdit_Click(Me, Nothing)
     End Sub
 
@@ -818,7 +813,7 @@ SaveError:
     ''' The Find button and Enter search every column for the text anywhere in it. Typing in the box
     ''' only matches the start of the vehicle name.
     ''' </summary>
-    Private Sub tsbFindVehicle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSearch.Click
+    Private Sub tsbSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSearch.Click
 
         Me.Cursor = Cursors.WaitCursor
         SearchList(lstVehicleData, txtFind, lblResults)
@@ -849,12 +844,10 @@ SaveError:
         LastVehicleSearch = Trim(txtFindSetting.Text)
         List.SelectedItems.Clear()
         Dim FoundFirst As Boolean = False
-        Dim itm As ListViewItem
         Dim Results As Integer = 0
         For i As Integer = 0 To List.Items.Count - 1
             If LCase(List.Items.Item(i).Text).StartsWith(LCase(LastVehicleSearch)) Then
-                itm = List.Items(i)
-                itm.ForeColor = Color.Blue
+                List.Items(i).ForeColor = Color.Blue
                 Results += 1
                 ' BeginUpdate runs only on the first match, so EndUpdate below is called only when
                 ' it did.
@@ -885,11 +878,11 @@ SaveError:
 
     End Sub
 
-    Private Sub txtFindPart_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFind.GotFocus
+    Private Sub txtFind_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFind.GotFocus
         txtFind.SelectAll()
     End Sub
 
-    Private Sub txtFindPart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFind.KeyDown
+    Private Sub txtFind_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFind.KeyDown
         If e.KeyCode = Keys.Enter Then
             SearchList(lstVehicleData, txtFind, lblResults)
             lstVehicleData.ListViewItemSorter = New ListViewItemComparer(Me.LastColumnSort, Me.LastColumnOrder)
@@ -898,13 +891,13 @@ SaveError:
         End If
     End Sub
 
-    Private Sub txtFindPart_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFind.KeyPress
-        If e.KeyChar = Chr(13) Then 'disable that annoying ding
+    Private Sub txtFind_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFind.KeyPress
+        If e.KeyChar = ControlChars.Cr Then 'disable that annoying ding
             e.Handled = True
         End If
     End Sub
 
-    Private Sub txtFindPart_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFind.TextChanged
+    Private Sub txtFind_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFind.TextChanged
         'when the text changes we will immediately clear the last results
         UnColorList(lstVehicleData, lblResults)
         ' Typing re-runs the prefix search. Clearing the box re-sorts, but whitespace-only text
@@ -938,7 +931,7 @@ SaveError:
     ''' Whitespace-only text clears the box and returns.
     ''' </summary>
     Private Sub SearchList(ByRef List As ListView, ByRef txtFind As ToolStripTextBox, ByRef lblResults As ToolStripLabel)
-        'remove selection
+        'uncolor any previous results
         UnColorList(List, lblResults)
 
         If Trim(txtFind.Text) = "" Then
@@ -1058,7 +1051,7 @@ SaveError:
         Me.Cursor = Cursors.WaitCursor
         ' Stores 1 for header size or 2 for content size, so the choice persists. Column 0, the
         ' vehicle name, is not resized.
-        xDeclare.xS.RegOptions.SetValue("ColumnResizeStyle", 1)
+        xDeclare.xS.RegOptions.SetValue("ColumnResizeStyle", CInt(ColumnHeaderAutoResizeStyle.HeaderSize))
         xDeclare.xO.ColumnResizeStyle = ColumnHeaderAutoResizeStyle.HeaderSize
         With Me.lstVehicleData
             .BeginUpdate()
@@ -1073,7 +1066,7 @@ SaveError:
     Private Sub ResizeListToContentToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResizeListToContentToolStripMenuItem.Click
         Me.Refresh()
         Me.Cursor = Cursors.WaitCursor
-        xDeclare.xS.RegOptions.SetValue("ColumnResizeStyle", 2)
+        xDeclare.xS.RegOptions.SetValue("ColumnResizeStyle", CInt(ColumnHeaderAutoResizeStyle.ColumnContent))
         xDeclare.xO.ColumnResizeStyle = ColumnHeaderAutoResizeStyle.ColumnContent
         With Me.lstVehicleData
             .BeginUpdate()
@@ -1092,6 +1085,6 @@ SaveError:
 
     End Sub
 
-    Private Sub txtFindVehicle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFind.Click
+    Private Sub txtFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFind.Click
     End Sub
 End Class
