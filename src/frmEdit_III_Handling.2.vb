@@ -142,11 +142,11 @@ End_Sub:
     ''' they are.
     ''' </summary>
     Private Sub ClearForm()
-        For gbox As Integer = 0 To Controls.Count - 1
-            If Controls.Item(gbox).GetType.Name = "GroupBox" Then
-                For ctrl As Integer = 0 To Controls.Item(gbox).Controls.Count - 1
-                    If Controls.Item(gbox).Controls.Item(ctrl).GetType.Name = "TextBox" Then
-                        Controls.Item(gbox).Controls.Item(ctrl).Text = ""
+        For intControlIndex As Integer = 0 To Controls.Count - 1
+            If Controls.Item(intControlIndex).GetType.Name = "GroupBox" Then
+                For intSubIndex As Integer = 0 To Controls.Item(intControlIndex).Controls.Count - 1
+                    If Controls.Item(intControlIndex).Controls.Item(intSubIndex).GetType.Name = "TextBox" Then
+                        Controls.Item(intControlIndex).Controls.Item(intSubIndex).Text = ""
                     End If
                 Next
             End If
@@ -242,8 +242,9 @@ End_Sub:
                      ByVal Misc As Boolean, _
                      ByVal Flags As Boolean)
 
-        ' A group that was never copied is Nothing and is skipped. And does not short-circuit, so
-        ' both sides are always evaluated.
+        ' The groups are structures, so IsNothing on them is never True and a group is pasted
+        ' whenever it is chosen; only the flags are skipped when none were copied. And does not
+        ' short-circuit, so both sides are always evaluated.
         If Design = True And Not IsNothing(xD.ClipBoardIII.CarData.Design) = True Then
             ' Pasted values go in as text without checks. Verify_VehicleData catches any
             ' non-numeric value later.

@@ -203,10 +203,10 @@ Err_Handler:
         xD.dbSavedSettingsIII.dtVehicles.AcceptChanges()
     End Sub
     Private Sub SaveVehicleData_ToSettings_Replace()
-        Dim strFields As String
+        Dim strFilter As String
         ' Looks the row up by the trimmed name, the same form in which presets are stored.
-        strFields = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(Trim(SettingName.Text), "'", "''") & "'"
-        Dim Row As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select(strFields)(0)
+        strFilter = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(Trim(SettingName.Text), "'", "''") & "'"
+        Dim Row As DataRow = xD.dbSavedSettingsIII.dtVehicles.Select(strFilter)(0)
         For i As Integer = 0 To Row.Table.Columns.Count - 1
             Dim strFieldName As String = Row.Table.Columns(i).ColumnName
             Dim trgFind As Control = Me.Controls.Find(strFieldName, True)(0)
@@ -251,11 +251,10 @@ Err_Handler:
     ''' dtImage. The field order here is the order of the handling text, not the table's column
     ''' order.
     ''' </summary>
-    Private Sub SaveItem_Vehicle_ToImage_New(ByRef Vehicle As ListViewItem, ByRef Row As DataRow)
+    Private Sub SaveItem_Vehicle_ToImage_New(ByRef VehicleItem As ListViewItem, ByRef Row As DataRow)
         Dim imgVehicle As ListViewItem = frmMain.lstVehicleData.SelectedItems(0)
         Dim blnSuccessful As Boolean
         Dim strData As String
-        Dim xField As DataTable = xD.dbHandlingIII.dtAllVehicles
         strData = ""
         blnSuccessful = False
         ' Names shorter than 8 characters get a second tab, so the Mass field starts at the same

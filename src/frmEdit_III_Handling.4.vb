@@ -12,17 +12,17 @@ Partial Public Class frmEdit_III_Handling
         Vehicle.SelectAll()
 
         'CHECK IF NO DEFAULT SETTINGS EXIST. IF NOT SAVE CURRENT SETTINGS WITH DEFAULT NAME
-        'Check if Vehicle already has a saved setting
+        'Check if Vehicle already has a saved setting named 'Default'
         Dim SearchString As String = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND " & _
                                      "SettingName = 'Default'"
 
-        Dim Vehicle_SettingsNewRows As DataRow()
+        Dim DefaultSettingRows As DataRow()
         'Search SavedSettings
-        Vehicle_SettingsNewRows = xD.dbSavedSettingsIII.dtVehicles.Select(SearchString)
+        DefaultSettingRows = xD.dbSavedSettingsIII.dtVehicles.Select(SearchString)
 
         ' A 'Default' row exists only after this vehicle has been opened once, so later openings
         ' skip this block and keep the stored values.
-        If Vehicle_SettingsNewRows.Length = 0 Then
+        If DefaultSettingRows.Length = 0 Then
             'Add Default Save
             SettingName.Text = "Default"
             SettingDescription.Text = "Default settings before modified with GTA Setting Manager"
@@ -110,8 +110,8 @@ Partial Public Class frmEdit_III_Handling
         Else
             Dim thisRow As DataRow = ID_rows(0)
 
-            ' The list, database row and image are updated in that order from the same row. Only
-            ' dtImage has its changes accepted afterwards.
+            ' The list and the database row are filled from the form, then the image line is rebuilt
+            ' from that row. dtImage has its changes accepted afterwards.
             SaveVehicleData_ToList(frmMain.lstVehicleData)
             SaveVehicleData_ToDatabase(thisRow)
             SaveItem_Vehicle_ToImage_New(VehicleItem, thisRow)
@@ -142,14 +142,6 @@ Partial Public Class frmEdit_III_Handling
 
 #Region "Settings Window"
     Private Sub mnuSettings_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSettings.CheckedChanged
-        Dim Collapse As Boolean = True
-
-
-        Dim PanelStatus As Integer = 0
-        '0 = Hidden
-        '1 = Showing
-        '2 = Hiding
-
         With Panel_Settings
             .Left = 237
             .Top = 50
@@ -224,14 +216,6 @@ Partial Public Class frmEdit_III_Handling
 
     End Sub
     Private Sub mnuSettings_Save_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSettings_Save.CheckedChanged
-        Dim Collapse As Boolean = True
-
-
-        Dim PanelStatus As Integer = 0
-        '0 = Hidden
-        '1 = Showing
-        '2 = Hiding
-
         With Panel_Settings_Save
             .Left = 0
             .Top = 26
@@ -300,14 +284,7 @@ Partial Public Class frmEdit_III_Handling
         End If
     End Sub
     Private Sub mnuSettings_Replace_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSettings_Replace.CheckedChanged
-        Dim Collapse As Boolean = True
-
         ToolTip1.Active = False
-
-        Dim PanelStatus As Integer = 0
-        '0 = Hidden
-        '1 = Showing
-        '2 = Hiding
 
 
         With Panel_Settings_Save
@@ -337,7 +314,6 @@ Partial Public Class frmEdit_III_Handling
             lstSettings_SelectedIndexChanged(Me, Nothing)
         ElseIf mnuSettings_Replace.Checked = True Then
             Dim thisRow As DataRow
-            Dim newID As Integer
 
             ' Unchecking both runs their handlers, so neither panel stays open on invalid data.
             If Verify_VehicleData() = False Then
@@ -409,7 +385,7 @@ Partial Public Class frmEdit_III_Handling
         End If
 
         Dim thisRow As DataRow
-        Dim RemoveItem As String
+        Dim SelectedSetting As String
         Me.Cursor = Cursors.WaitCursor
         ' BeginUpdate suppresses a repaint per removed item until EndUpdate.
         lstSettings.BeginUpdate()
@@ -420,11 +396,11 @@ Partial Public Class frmEdit_III_Handling
         ' always the next one. Three selected presets take three passes, each deleting the row,
         ' the list item and the combo entry.
         Do While lstSettings.SelectedItems.Count <> 0
-            RemoveItem = lstSettings.SelectedItems(0).Text
-            thisRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "'" & " AND " & "SettingName = " & "'" & Replace(RemoveItem, "'", "''") & "'")(0)
+            SelectedSetting = lstSettings.SelectedItems(0).Text
+            thisRow = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "'" & " AND " & "SettingName = " & "'" & Replace(SelectedSetting, "'", "''") & "'")(0)
             thisRow.Delete()
             lstSettings.SelectedItems(0).Remove()
-            cmbSettings.Items.Remove(RemoveItem)
+            cmbSettings.Items.Remove(SelectedSetting)
         Loop
         lstSettings.EndUpdate()
         cmbSettings.EndUpdate()

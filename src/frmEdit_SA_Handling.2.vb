@@ -97,7 +97,7 @@ Partial Public Class frmEdit_SA_Handling
     End Function
 
     Private Function Verify_SettingData_Replace() As Boolean
-        'Avoid nulls. Avoid duplicate Vehicle/SettingName
+        'Require exactly one saved row for this Vehicle/SettingName
         Dim dRows() As DataRow
         Dim f As String = "Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND " & _
                           "SettingName = '" & Replace(Trim(SettingName.Text), "'", "''") & "'"
@@ -232,8 +232,9 @@ Partial Public Class frmEdit_SA_Handling
     End Sub
 
     ''' <summary>
-    ''' A group is pasted only when it is chosen and its clipboard slot exists. Owner is not
-    ''' compared, so data from any vehicle is written into the current fields.
+    ''' A group is pasted whenever it is chosen: the clipboard groups are structures, so their
+    ''' IsNothing checks are never True. Only the flags are skipped when none were copied. Owner
+    ''' is not compared, so data from any vehicle is written into the current fields.
     ''' </summary>
     Public Sub Paste(ByVal Design As Boolean, _
                     ByVal Engine As Boolean, ByVal Traction As Boolean, ByVal Suspension As Boolean, _
@@ -241,7 +242,7 @@ Partial Public Class frmEdit_SA_Handling
 
         If Design And Not IsNothing(xD.ClipBoardSA.CarData.Design) Then
             With xD.ClipBoardSA.CarData.Design
-                Mass.Text = .Mass                   'Does nothing if object has not been instantiated
+                Mass.Text = .Mass
                 TurnMass.Text = .TurnMass
                 DragMultiplier.Text = .DragMultiplier
                 PercentSubmerged.Text = .PercentSubmerged

@@ -105,7 +105,7 @@ Partial Public Class frmEdit_SA_Handling
     End Sub
 
     Private Sub Load_SavedSettings()
-        Dim Vehicles As DataRow() = xDeclare.xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Replace(Me.Vehicle.Text, "'", "''") & "'")
+        Dim Settings As DataRow() = xDeclare.xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Replace(Me.Vehicle.Text, "'", "''") & "'")
         Dim Index As Integer
         Dim Item As ListViewItem
         Dim drTemp As DataRow
@@ -117,11 +117,11 @@ Partial Public Class frmEdit_SA_Handling
         lstSettings.BeginUpdate()
         lstSettings.Items.Clear()
 
-        For Index = 0 To Vehicles.Length - 1
+        For Index = 0 To Settings.Length - 1
             Item = New ListViewItem()
-            cmbSettings.Items.Add(Vehicles(Index).Item("SettingName"))
-            Item.Text = CStr(Vehicles(Index).Item("SettingName"))
-            Item.SubItems.Add(Vehicles(Index).Item("SettingDescription"))
+            cmbSettings.Items.Add(Settings(Index).Item("SettingName"))
+            Item.Text = CStr(Settings(Index).Item("SettingName"))
+            Item.SubItems.Add(Settings(Index).Item("SettingDescription"))
             Item.ImageIndex = 0
             lstSettings.Items.Add(Item)
         Next
@@ -305,17 +305,16 @@ ErrTrap:
         End If
     End Sub
 
-    Private Sub SaveItem_Vehicle_ToImage_New(ByRef Vehicle As ListViewItem, ByRef Row As DataRow)
-        Dim dtTable As DataTable = xDeclare.xD.dbHandlingSA.dtAllVehicles
+    Private Sub SaveItem_Vehicle_ToImage_New(ByRef VehicleItem As ListViewItem, ByRef Row As DataRow)
         Dim strValue As String = ""
-        Dim CurrentID As String
+        Dim CurrentLine As String
         Dim UpdatedOK As Boolean = False
 
         ' A name under 8 characters gets a second tab so the next field lands on the same column
         ' as for longer names. With 8-wide tab stops, a 6-character name plus two tabs and an
         ' 8-character name plus one tab both reach column 16. The length check uses the list
         ' item's text, but the row's Vehicle value is what gets written.
-        If Vehicle.Text.Length < 8 Then
+        If VehicleItem.Text.Length < 8 Then
             strValue = Row.Item("Vehicle") & vbTab
         Else
             strValue = CStr(Row.Item("Vehicle"))
@@ -364,14 +363,14 @@ ErrTrap:
         Dim Index As Integer
 
         For Index = 0 To xDeclare.xD.dbHandlingSA.dtImage.Rows.Count - 1
-            CurrentID = CStr(xDeclare.xD.dbHandlingSA.dtImage.Rows.Item(Index).Item(0))
+            CurrentLine = CStr(xDeclare.xD.dbHandlingSA.dtImage.Rows.Item(Index).Item(0))
 
             ' Any line containing ";" is never matched or overwritten.
-            If CurrentID.Contains(";") Then Continue For
+            If CurrentLine.Contains(";") Then Continue For
 
             ' Only the first line whose parsed identifier equals the item text is replaced. Column
             ' 0 holds the whole line.
-            If xF.Parse_SA_HandlingID(CurrentID) = Vehicle.Text Then
+            If xF.Parse_SA_HandlingID(CurrentLine) = VehicleItem.Text Then
                 xDeclare.xD.dbHandlingSA.dtImage.Rows(Index).Item(0) = strValue
                 xDeclare.xD.dbHandlingSA.dtImage.AcceptChanges()
                 UpdatedOK = True

@@ -86,7 +86,7 @@ error_handler:
         ' A vehicle must be selected in the main list; the first selected item is the one edited.
         Load_VehicleData(frmMain.lstVehicleData.SelectedItems(0).Text)
         Load_SavedSettings()
-        ' The save panel starts collapsed. Its expand code runs only when the height is exactly 0.
+        ' The save panel starts collapsed. Its expand code runs whenever the panel is hidden.
         Panel_Settings_Save.Height = 0
         xS.Triggers.FormLoaded_EditHandlingData = True 'looks like everything loaded fine
     End Sub
@@ -169,7 +169,7 @@ error_handler:
             Dim Row As DataRow = Rows(0)
             ' The list, the vehicle row and the image table are updated in this order, and then
             ' the image table changes are accepted.
-            SaveVehicleData_ToList(frmMain.lstVehicleData) 'Saves data to the lvwVehiclesFiltered list
+            SaveVehicleData_ToList(frmMain.lstVehicleData) 'Saves data to the frmMain.lstVehicleData list
             SaveVehicleData_ToDatabase(Row) 'Saves data to the Vehicles data layer
             SaveItem_Vehicle_ToImage_New(LI, Row)
             xD.dbHandlingSA.dtImage.AcceptChanges() 'saves the changes to this table
@@ -194,7 +194,6 @@ error_handler:
 
     Private Sub mnuSettings_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSettings.CheckedChanged
         Const EXPANDING As Boolean = True, COLLAPSED As Boolean = False
-        Const time As Integer = 0
         ' The panel is repositioned on every toggle, whatever its designer layout.
         With Panel_Settings
             .Left = 259 : .Top = 50 : .Width = 414
@@ -203,9 +202,9 @@ error_handler:
         Select Case mnuSettings.Checked
             Case COLLAPSED 'collapse the panel
                 With Panel_Settings
-                    ' Heights move in exact steps, so each loop stops only because 200 is a
-                    ' multiple of 10 and of 4. A step or target that does not divide evenly never
-                    ' reaches equality and loops forever.
+                    ' The height moves in exact steps, so this loop stops only because 200 is a
+                    ' multiple of 10. A step that does not divide it evenly never reaches 0 and
+                    ' loops forever.
                     .Height = 200
                     Do Until .Height = 0
                         .Height -= 10
@@ -245,7 +244,6 @@ error_handler:
     End Sub
 
     Private Sub mnuSettings_Save_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSettings_Save.CheckedChanged
-        Const time As Integer = 0
         With Panel_Settings_Save
             .Left = 0 : .Top = 26 : .Width = 412
         End With
@@ -274,7 +272,7 @@ error_handler:
                 btnSaveSettings.Text = "  Save" : btnSaveSettings.Image = My.Resources.Floppy_16
                 Me.Update()
                 With Panel_Settings_Save
-                    ' The panel is expanded only from fully collapsed. It grows to 170 in steps of
+                    ' The panel is expanded only while it is hidden. It grows to 170 in steps of
                     ' 2 and is then set to 172, the height the collapse code checks for.
                     If Not .Visible Then
                         .Visible = True
@@ -291,12 +289,11 @@ error_handler:
     End Sub
     Private Sub mnuSettings_Replace_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSettings_Replace.CheckedChanged
         ToolTip1.Active = False
-        Const time As Integer = 0
         With Panel_Settings_Save
             .Left = 0 : .Top = 26 : .Width = 412
         End With
         Select Case mnuSettings_Replace.Checked
-            Case False 'Save
+            Case False 'Replace
                 With Panel_Settings_Save
                     If .Height = 172 Then
                         Do Until .Height = 0

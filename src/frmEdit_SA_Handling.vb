@@ -67,7 +67,8 @@ Partial Public Class frmEdit_SA_Handling
     Friend WithEvents ToolTipInfo As System.Windows.Forms.ToolTip
 
     ''' <summary>
-    ''' This field starts as False, the default for a Boolean. Nothing in this class sets it.
+    ''' This field starts as False, the default for a Boolean. The cmbSettings and lstFlags
+    ''' handlers act only while it is True.
     ''' </summary>
     Private FormLoaded As Boolean
 End Class

@@ -27,7 +27,7 @@ Partial Public Class frmEdit_SA_Handling_Batch
                 ' The type name must equal "TextBox" exactly, so controls derived from TextBox are
                 ' not cleared.
                 If item.GetType.Name = "TextBox" Then
-                    CType(item, TextBox).Text = ""
+                    item.Text = ""
                 End If
             End If
         Next
@@ -152,7 +152,7 @@ ExitWithFalse:
         End If
 
         'Initialize the lable on the form
-        Vehicle.Text = CStr(frmMain.lstVehicleData.SelectedItems.Count) & " vehicles selected"
+        Vehicle.Text = frmMain.lstVehicleData.SelectedItems.Count & " vehicles selected"
     End Sub
 
     Private Sub SaveVehicles(ByRef List As ListView, ByRef dtAllVehicles As DataTable, ByRef dtImage As DataTable)
@@ -218,7 +218,7 @@ ExitWithFalse:
                             'Parse all settings (excluding the Vehicle column)
                             For Each col In dtAllVehicles.Columns
                                 If col.Caption = "Vehicle" Then Continue For
-                                itm.SubItems(col.Caption).Text = CType(xF.Parse_SA_VehicleOther(col.Caption, CStr(drwOrig.Item(col.Caption))), String)
+                                itm.SubItems(col.Caption).Text = xF.Parse_SA_VehicleOther(col.Caption, drwOrig.Item(col.Caption))
                             Next
                             System.Windows.Forms.Application.DoEvents()
                         Next
@@ -237,14 +237,14 @@ ExitWithFalse:
                 Dim itmVehicle As ListViewItem = List.SelectedItems.Item(i)		'Used to get vehicle data info
 
                 'Set the status on the statusbar as each record is processed
-                lblStatus.Text = "Editing vehicle " & CStr(i + 1) & " of " & PB1.Maximum & " (" & itmVehicle.Text & ")"
+                lblStatus.Text = "Editing vehicle " & (i + 1) & " of " & PB1.Maximum & " (" & itmVehicle.Text & ")"
 
                 'Retrieve the source data from the database
                 Dim drwAll As DataRow = dtAllVehicles.Select("Vehicle = '" & itmVehicle.Text.Replace("'", "''") & "'")(0)
 
                 For Each col As DataColumn In dtAllVehicles.Columns
                     'col.Caption has the column name.
-                    'col.ColumnName is the temporary name assigned by vbnet.
+                    'col.ColumnName is the same name: no caption is set, so Caption defaults to it.
 
                     'Update data based on the form settings only if the field is numeric
                     'Don't throw an error if not
@@ -283,7 +283,7 @@ ExitWithFalse:
 
 
                             'Update the line on the display 
-                            itmVehicle.SubItems(col.Caption).Text = CStr(xF.Parse_SA_VehicleOther(col.Caption, CStr(drwAll.Item(col.Caption))))
+                            itmVehicle.SubItems(col.Caption).Text = xF.Parse_SA_VehicleOther(col.Caption, drwAll.Item(col.Caption))
 
                         End If
 
@@ -373,7 +373,7 @@ ExitWithFalse:
 
                     If item.GetType.Name = "TextBox" Then
                         ' The value is written untrimmed, exactly as it was entered.
-                        CType(item, TextBox).Text = Value
+                        item.Text = Value
                     End If
                 Next
             End If
@@ -391,8 +391,7 @@ ExitWithFalse:
         If xF.Ask_EditMultipleVehicles(cmbMode.Text) = MsgBoxResult.No Then Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
-        Dim refOriginForm As frmMain = frmMain
-        SaveVehicles(refOriginForm.lstVehicleData, xD.dbHandlingSA.dtAllVehicles, xD.dbHandlingSA.dtImage)
+        SaveVehicles(frmMain.lstVehicleData, xD.dbHandlingSA.dtAllVehicles, xD.dbHandlingSA.dtImage)
 
         Me.Cursor = Cursors.Default
     End Sub

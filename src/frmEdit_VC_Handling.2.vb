@@ -204,7 +204,8 @@ Verify_Failed:
     End Sub
 
     ''' <summary>
-    ''' A group is pasted only when it is selected and its clipboard section is not Nothing. Owner
+    ''' A group is pasted whenever it is selected: the clipboard sections are structures, so their
+    ''' IsNothing checks are never True. Only the flags are skipped when none were copied. Owner
     ''' and ID are never pasted.
     ''' </summary>
     Public Sub Paste(Design As Boolean, Engine As Boolean, Traction As Boolean, Suspension As Boolean, Brakes As Boolean, Misc As Boolean, Flags As Boolean)
@@ -253,10 +254,8 @@ Verify_Failed:
             RearLights.Text = xD.ClipBoardVC.CarData.Misc.RearLights
         End If
         If Flags And Not IsNothing(xD.ClipBoardVC.CarData.Flags) Then
-            Dim Res_LoadFlags As MsgBoxResult
             ' Any answer other than Yes, not just No, leaves the flags unchanged.
-            Res_LoadFlags = xF.Ask_PasteFlags
-            Select Case Res_LoadFlags
+            Select Case xF.Ask_PasteFlags
                 Case MsgBoxResult.No
                     'Do nothing
                 Case MsgBoxResult.Yes

@@ -76,8 +76,7 @@ Partial Public Class frmEdit_VC_Handling
                 c.Text = xF.Parse_VC_VehicleOther(strColName, DR(strColName))
             End If
         Next
-        ' FormLoaded is left False here. Only Load_SelectedSetting sets it back to True after
-        ' loading its flags.
+        ' FormLoaded is left False here. The caller sets it back to True once the load is done.
         FormLoaded = False
         xF.Load_Flags_VC(Flags.Text, lstFlags)
     End Sub
@@ -124,9 +123,9 @@ Partial Public Class frmEdit_VC_Handling
         End If
     End Sub
 
-    Private Sub Load_SelectedSetting(ByVal SettingName As String)
+    Private Sub Load_SelectedSetting(ByVal strSettingName As String)
         Dim strColName As String
-        Dim DR As DataRow = xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(SettingName, "'", "''") & "'")(0)
+        Dim DR As DataRow = xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Replace(Vehicle.Text, "'", "''") & "' AND SettingName = '" & Replace(strSettingName, "'", "''") & "'")(0)
 
         Dim c As Control
         For i As Integer = 0 To DR.Table.Columns.Count - 1
@@ -157,7 +156,7 @@ Partial Public Class frmEdit_VC_Handling
     End Sub
 
     Private Sub SaveVehicleData_ToDatabase(ByRef Row As DataRow)
-        ' Code will only save values to the table - changes to the DataSet must be manually accepted.
+        ' Writes the form values into Row, then accepts the row's changes.
         On Error GoTo Error_Handler
 
         Dim strColName As String
@@ -191,7 +190,7 @@ Error_Handler:
     End Sub
 
     Private Sub SaveVehicleData_ToSettings_New()
-        ' When this subroutine is run, values are saved into the dtSavedSettings DataTable and DataSet is accepted
+        ' When this subroutine is run, values are added to the saved-settings table and the table's changes are accepted
         Dim strColName As String
         Dim c As Control
         Dim DR As DataRow
@@ -220,7 +219,7 @@ Error_Handler:
     End Sub
 
     Private Sub SaveVehicleData_ToSettings_Replace()
-        ' When this subroutine is run, values are saved into the dtSavedSettings DataTable but the DataSet is NOT accepted
+        ' When this subroutine is run, values are saved into the matching saved-settings row and only that row is accepted
         Dim strColName As String
         Dim c As Control
         Dim DR As DataRow
@@ -251,21 +250,21 @@ Error_Handler:
 
         ' With no selected item this throws, and the handler below shows the message.
         LVI = List.SelectedItems(0)
-        Dim f As String
+        Dim strColName As String
         Dim c As Control = Nothing
         ' Column 0 holds the item text and is skipped. Each header text must equal both a control
         ' name and a subitem key, or the lookup returns Nothing and the handler fires.
         For i As Integer = 1 To List.Columns.Count - 1
-            f = List.Columns(i).Text
-            Select Case f
+            strColName = List.Columns(i).Text
+            Select Case strColName
                 Case "ABS"
                     Select Case ABS.Checked
-                        Case False : LVI.SubItems(f).Text = "No" 'False
-                        Case True : LVI.SubItems(f).Text = "Yes" 'True
+                        Case False : LVI.SubItems(strColName).Text = "No" 'False
+                        Case True : LVI.SubItems(strColName).Text = "Yes" 'True
                     End Select
                 Case Else
-                    c = Controls.Find(f, True)(0)
-                    LVI.SubItems(f).Text = xF.Parse_VC_VehicleOther(f, xF.Parse_VC_VehicleOther(f, c.Text))
+                    c = Controls.Find(strColName, True)(0)
+                    LVI.SubItems(strColName).Text = xF.Parse_VC_VehicleOther(strColName, xF.Parse_VC_VehicleOther(strColName, c.Text))
             End Select
 
         Next
@@ -279,20 +278,18 @@ Error_Handler:
         End If
     End Sub
 
-    Private Sub SaveItem_Vehicle_ToImage_New(ByRef Vehicle As ListViewItem, ByRef Row As DataRow)
-        ' When this subroutine is run, values are updated in the PRIMARY DATABASE and will mark that there are 'unsaved changes'
+    Private Sub SaveItem_Vehicle_ToImage_New(ByRef VehicleItem As ListViewItem, ByRef Row As DataRow)
+        ' When this subroutine is run, the vehicle's line in the handling file image is replaced and 'unsaved changes' is marked
 
-        Dim dtDataTable As DataTable
         Dim strNewDataLine As String
         Dim VehicleFound As Boolean
 
         ' Set Variables
-        dtDataTable = xD.dbHandlingVC.dtAllVehicles
         strNewDataLine = ""
         VehicleFound = False
 
         ' Create New Data Line for Database
-        If Vehicle.Text.Length < 8 Then strNewDataLine = Row("Vehicle") & vbTab Else strNewDataLine = Row("Vehicle")
+        If VehicleItem.Text.Length < 8 Then strNewDataLine = Row("Vehicle") & vbTab Else strNewDataLine = Row("Vehicle")
         ' The format keeps at least one decimal and at most seven: 1200 gives "1200.0" and 0.25
         ' gives "0.25". The field order below is the column order of the handling line. Integer
         ' and code fields are written unformatted.
@@ -331,16 +328,14 @@ Error_Handler:
 
 
         ' Save Data
-        Dim strTwo As String
-        Dim strTwoID As String
+        Dim strImageLine As String
         For i As Integer = 0 To xD.dbHandlingVC.dtImage.Rows.Count - 1
-            strTwo = xD.dbHandlingVC.dtImage.Rows(i)(0)
+            strImageLine = xD.dbHandlingVC.dtImage.Rows(i)(0)
             ' A line containing ";" anywhere is skipped, not only a line that starts with it.
-            If strTwo.Contains(";") Then Continue For
+            If strImageLine.Contains(";") Then Continue For
 
-            strTwoID = xF.Parse_VC_HandlingID(strTwo)
             ' Only the first line with a matching ID is replaced.
-            If strTwoID = Vehicle.Text Then
+            If xF.Parse_VC_HandlingID(strImageLine) = VehicleItem.Text Then
                 xD.dbHandlingVC.dtImage.Rows(i)(0) = strNewDataLine
                 xD.dbHandlingVC.dtImage.AcceptChanges()
                 VehicleFound = True

@@ -81,10 +81,10 @@ Partial Public Class frmEdit_VC_Handling
             Exit Sub
         End If
 
-        'Select the Dgv Item to be edited
+        'Take the vehicle's DataRow to be edited
         Dim row As DataRow = rows(0)
 
-        'Save the vehicle Data to the cars handling, flags, dmgseam and vehiclenames
+        'Save the vehicle data to the main list, the vehicle table row and the handling file image
         Me.SaveVehicleData_ToList(frmMain.lstVehicleData)
         SaveVehicleData_ToDatabase(row)
         Me.SaveItem_Vehicle_ToImage_New(item, row)
@@ -201,9 +201,7 @@ Partial Public Class frmEdit_VC_Handling
                 lstSettings_SelectedIndexChanged(Me, Nothing)
             Case OpenYN
                 'Verify The Data
-                Dim m As Boolean
-                m = Me.Verify_VehicleData()
-                If m = False Then
+                If Not Me.Verify_VehicleData() Then
                     Exit Sub
                 End If
 
@@ -270,9 +268,7 @@ Partial Public Class frmEdit_VC_Handling
                 lstSettings_SelectedIndexChanged(Me, Nothing)
             Case OpenYN
                 'Verify that The Data is in the appropriate behaviour :S and a settings is selected
-                Dim Verify As Boolean
-                Verify = Me.Verify_VehicleData
-                If Verify = False Then
+                If Not Me.Verify_VehicleData() Then
                     mnuSettings_Replace.Checked = False
                     mnuSettings.Checked = False
                     Exit Sub
@@ -329,9 +325,7 @@ Partial Public Class frmEdit_VC_Handling
         End If
 
         'Confirm the Deletion
-        Dim Response As MsgBoxResult
-        Response = xF.Ask_DeleteSelection
-        If Response = MsgBoxResult.No Then Exit Sub
+        If xF.Ask_DeleteSelection = MsgBoxResult.No Then Exit Sub
 
         'Delete the stuff
         Me.Cursor = Cursors.WaitCursor
