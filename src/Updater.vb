@@ -14,7 +14,7 @@ Public Class Updater
         If Not bwUpdater.IsBusy Then bwUpdater.RunWorkerAsync(intWait)
     End Sub
 
-    Private Shared Sub bwCheckUpdate_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwUpdater.DoWork
+    Private Shared Sub bwUpdater_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwUpdater.DoWork
         Dim arrstrURL() As String = New String() {"http://www.fenritia.110mb.com/download/", "http://www.fenritia.com/download/"}
         Dim strURL As String
 

@@ -50,7 +50,7 @@ Public Class frmDefault
     Me.Hide()
   End Sub
 
-  Private Sub txtHandling_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtHandlingVC.MouseDoubleClick
+  Private Sub txtHandlingVC_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtHandlingVC.MouseDoubleClick
     txtHandlingVC.SelectAll()
   End Sub
 

@@ -1,5 +1,6 @@
 ''' <summary>
-''' Lists restore failures per column: vehicle, setting name and exception message.
+''' Lists failures per column from batch edits and default restores: vehicle, column name and
+''' exception message.
 ''' </summary>
 Public Class frmErrorBatch
 

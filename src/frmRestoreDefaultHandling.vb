@@ -20,7 +20,7 @@ Public Class frmRestoreDefaultHandling
         End If
     End Sub
 
-    Private Sub frmProgress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRestoreDefaultHandling_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Restore Default Settings"
         Me.ControlBox = True
         Me.PB.Value = 0
@@ -44,18 +44,18 @@ Public Class frmRestoreDefaultHandling
         Dim dcItem As DataColumn
 
         Dim liSelected As ListViewItem = Nothing
-        Dim viDefault, viCurrent As DataRow
+        Dim drHandling, drSavedDefault As DataRow
         Dim i, j As Integer
         For i = 0 To frmMain.lstVehicleData.SelectedItems.Count - 1
             liSelected = frmMain.lstVehicleData.SelectedItems(i)
 
             Me.lblStatus.Text = "Restoring vehicle " & (i + 1) & " of " & Me.PB.Maximum & " (" & liSelected.Text & ")"
 
-            viDefault = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
+            drHandling = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
             Try
                 ' An empty Select result makes (0) throw. The vehicle is then skipped with a
                 ' message, and the bar does not step for it.
-                viCurrent = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
+                drSavedDefault = xD.dbSavedSettingsIII.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
             Catch ex As Exception
                 MsgBox("Vehicle '" & liSelected.Text & "' does not have default settings to apply.", MsgBoxStyle.Exclamation, "Default Settings")
                 Continue For
@@ -71,7 +71,7 @@ Public Class frmRestoreDefaultHandling
                 ' A failed column is logged to frmErrorBatch, and its list cell is left as it was.
                 ' The remaining columns are still copied.
                 Try
-                    viDefault(dcItem.Caption) = viCurrent(dcItem.Caption)
+                    drHandling(dcItem.Caption) = drSavedDefault(dcItem.Caption)
                 Catch ex As Exception
                     Dim liErr As New ListViewItem()
                     liErr.Text = liSelected.Text
@@ -82,10 +82,10 @@ Public Class frmRestoreDefaultHandling
                     Continue For
                 End Try
 
-                liSelected.SubItems(dcItem.Caption).Text = xF.Parse_III_VehicleOther(dcItem.Caption, viDefault(dcItem.Caption))
+                liSelected.SubItems(dcItem.Caption).Text = xF.Parse_III_VehicleOther(dcItem.Caption, drHandling(dcItem.Caption))
             Next
             ' Runs even when some columns failed, using the values that were copied.
-            xF.SaveVehicleSettings_ToImage_III(liSelected, viDefault)
+            xF.SaveVehicleSettings_ToImage_III(liSelected, drHandling)
             Me.PB.PerformStep()
             ' Lets a click on the window's close box be processed here, which is where Cancel can
             ' become True.
@@ -106,13 +106,13 @@ Public Class frmRestoreDefaultHandling
                     ' reverted rows, including vehicle i itself.
                     For j = 0 To i
                         liSelected = frmMain.lstVehicleData.SelectedItems(j)
-                        viDefault = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
+                        drHandling = xD.dbHandlingIII.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
                         For Each dcItem In xD.dbHandlingIII.dtAllVehicles.Columns
                             If dcItem.Caption = "Vehicle" Then
                                 Continue For
                             End If
 
-                            liSelected.SubItems(dcItem.Caption).Text = xF.Parse_III_VehicleOther(dcItem.Caption, viDefault(dcItem.Caption))
+                            liSelected.SubItems(dcItem.Caption).Text = xF.Parse_III_VehicleOther(dcItem.Caption, drHandling(dcItem.Caption))
                         Next
                         Application.DoEvents()
                     Next
@@ -156,16 +156,16 @@ Public Class frmRestoreDefaultHandling
         Dim dcItem As DataColumn
 
         Dim liSelected As ListViewItem = Nothing
-        Dim viDefault, viCurrent As DataRow
+        Dim drHandling, drSavedDefault As DataRow
         Dim i, j As Integer
         For i = 0 To frmMain.lstVehicleData.SelectedItems.Count - 1
             liSelected = frmMain.lstVehicleData.SelectedItems(i)
 
             Me.lblStatus.Text = "Restoring vehicle " & (i + 1) & " of " & Me.PB.Maximum & " (" & liSelected.Text & ")"
 
-            viDefault = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
+            drHandling = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
             Try
-                viCurrent = xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
+                drSavedDefault = xD.dbSavedSettingsVC.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
             Catch ex As Exception
                 MsgBox("Vehicle '" & liSelected.Text & "' does not have default settings to apply.", MsgBoxStyle.Exclamation, "Default Settings")
                 Continue For
@@ -177,7 +177,7 @@ Public Class frmRestoreDefaultHandling
                 End If
 
                 Try
-                    viDefault(dcItem.Caption) = viCurrent(dcItem.Caption)
+                    drHandling(dcItem.Caption) = drSavedDefault(dcItem.Caption)
                 Catch ex As Exception
                     Dim liErr As New ListViewItem()
                     liErr.Text = liSelected.Text
@@ -188,9 +188,9 @@ Public Class frmRestoreDefaultHandling
                     Continue For
                 End Try
 
-                liSelected.SubItems(dcItem.Caption).Text = xF.Parse_VC_VehicleOther(dcItem.Caption, viDefault(dcItem.Caption))
+                liSelected.SubItems(dcItem.Caption).Text = xF.Parse_VC_VehicleOther(dcItem.Caption, drHandling(dcItem.Caption))
             Next
-            xF.SaveVehicleSettings_ToImage_VC(liSelected, viDefault)
+            xF.SaveVehicleSettings_ToImage_VC(liSelected, drHandling)
             Me.PB.PerformStep()
             Application.DoEvents()
 
@@ -204,13 +204,13 @@ Public Class frmRestoreDefaultHandling
                     xD.dbHandlingVC.dtImage.RejectChanges()
                     For j = 0 To i
                         liSelected = frmMain.lstVehicleData.SelectedItems(j)
-                        viDefault = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
+                        drHandling = xD.dbHandlingVC.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
                         For Each dcItem In xD.dbHandlingVC.dtAllVehicles.Columns
                             If dcItem.Caption = "Vehicle" Then
                                 Continue For
                             End If
 
-                            liSelected.SubItems(dcItem.Caption).Text = xF.Parse_VC_VehicleOther(dcItem.Caption, viDefault(dcItem.Caption))
+                            liSelected.SubItems(dcItem.Caption).Text = xF.Parse_VC_VehicleOther(dcItem.Caption, drHandling(dcItem.Caption))
                         Next
                         Application.DoEvents()
                     Next
@@ -247,16 +247,16 @@ Public Class frmRestoreDefaultHandling
         Dim dcItem As DataColumn
 
         Dim liSelected As ListViewItem = Nothing
-        Dim viDefault, viCurrent As DataRow
+        Dim drHandling, drSavedDefault As DataRow
         Dim i, j As Integer
         For i = 0 To frmMain.lstVehicleData.SelectedItems.Count - 1
             liSelected = frmMain.lstVehicleData.SelectedItems(i)
 
             Me.lblStatus.Text = "Restoring vehicle " & (i + 1) & " of " & Me.PB.Maximum & " (" & liSelected.Text & ")"
 
-            viDefault = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
+            drHandling = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
             Try
-                viCurrent = xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
+                drSavedDefault = xD.dbSavedSettingsSA.dtVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "' AND SettingName = 'Default'")(0)
             Catch ex As Exception
                 MsgBox("Vehicle '" & liSelected.Text & "' does not have default settings to apply.", MsgBoxStyle.Exclamation, "Default Settings")
                 Continue For
@@ -268,7 +268,7 @@ Public Class frmRestoreDefaultHandling
                 End If
 
                 Try
-                    viDefault(dcItem.Caption) = viCurrent(dcItem.Caption)
+                    drHandling(dcItem.Caption) = drSavedDefault(dcItem.Caption)
                 Catch ex As Exception
                     Dim liErr As New ListViewItem()
                     liErr.Text = liSelected.Text
@@ -279,9 +279,9 @@ Public Class frmRestoreDefaultHandling
                     Continue For
                 End Try
 
-                liSelected.SubItems(dcItem.Caption).Text = xF.Parse_SA_VehicleOther(dcItem.Caption, viDefault(dcItem.Caption))
+                liSelected.SubItems(dcItem.Caption).Text = xF.Parse_SA_VehicleOther(dcItem.Caption, drHandling(dcItem.Caption))
             Next
-            xF.SaveVehicleSettings_ToImage_SA(liSelected, viDefault)
+            xF.SaveVehicleSettings_ToImage_SA(liSelected, drHandling)
             Me.PB.PerformStep()
             Application.DoEvents()
 
@@ -295,13 +295,13 @@ Public Class frmRestoreDefaultHandling
                     xD.dbHandlingSA.dtImage.RejectChanges()
                     For j = 0 To i
                         liSelected = frmMain.lstVehicleData.SelectedItems(j)
-                        viDefault = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
+                        drHandling = xD.dbHandlingSA.dtAllVehicles.Select("Vehicle = '" & Replace(liSelected.Text, "'", "''") & "'")(0)
                         For Each dcItem In xD.dbHandlingSA.dtAllVehicles.Columns
                             If dcItem.Caption = "Vehicle" Then
                                 Continue For
                             End If
 
-                            liSelected.SubItems(dcItem.Caption).Text = xF.Parse_SA_VehicleOther(dcItem.Caption, viDefault(dcItem.Caption))
+                            liSelected.SubItems(dcItem.Caption).Text = xF.Parse_SA_VehicleOther(dcItem.Caption, drHandling(dcItem.Caption))
                         Next
                         Application.DoEvents()
                     Next
@@ -333,7 +333,7 @@ Public Class frmRestoreDefaultHandling
     ''' Runs the restore synchronously once the dialog is visible. Meanwhile the flag makes
     ''' FormClosing turn close clicks into cancel requests.
     ''' </summary>
-    Private Sub frmProgress_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub frmRestoreDefaultHandling_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         Me.RestoreInProgress = True
 
         Select Case xS.Mode

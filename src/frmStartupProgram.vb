@@ -120,8 +120,7 @@ Public Class frmStartupProgram
                 .FileName = FileName
             End If
 
-            Dim rResult As System.Windows.Forms.DialogResult = .ShowDialog
-            If rResult = DialogResult.OK Then
+            If .ShowDialog = DialogResult.OK Then
                 txtFileName.Text = dlgOpen.FileName
             End If
 
@@ -133,7 +132,7 @@ Public Class frmStartupProgram
         Return bReturn
     End Function
 
-    Private Sub frmInput_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmStartupProgram_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Runs the handler once so the user name and password controls match the checkbox state
         ' when the form opens. The handler does not use e, so passing Nothing is fine.
         cbRunDifferentUser_CheckedChanged(Me, Nothing)
@@ -158,10 +157,6 @@ Public Class frmStartupProgram
         ' It only closes when DialogResult is set below.
         If Not Validate_Info() Then Exit Sub
 
-        Dim psiRun As New ProcessStartInfo
-
-
-
         Me.Cursor = Cursors.WaitCursor
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Cursor = Cursors.Default
@@ -180,7 +175,7 @@ Public Class frmStartupProgram
             If Trim(txtFileName.Text) <> "" And My.Computer.FileSystem.FileExists(txtFileName.Text) Then
                 dlgOpen.FileName = txtFileName.Text
 
-                'Move to the working directory
+                'Start in the file's folder
             ElseIf Trim(txtFileName.Text) <> "" And My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.GetParentPath(txtFileName.Text)) Then
                 dlgOpen.InitialDirectory = My.Computer.FileSystem.GetParentPath(txtFileName.Text)
 
@@ -197,8 +192,7 @@ Public Class frmStartupProgram
             dlgOpen.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         End Try
 
-        Dim rResult As DialogResult = dlgOpen.ShowDialog
-        If rResult = Windows.Forms.DialogResult.OK Then
+        If dlgOpen.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtFileName.Text = dlgOpen.FileName
         End If
     End Sub
@@ -222,8 +216,7 @@ Public Class frmStartupProgram
             dlgFolder.SelectedPath = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         End Try
 
-        Dim rResult As DialogResult = dlgFolder.ShowDialog
-        If rResult = Windows.Forms.DialogResult.OK Then
+        If dlgFolder.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtWorkingDirectory.Text = dlgFolder.SelectedPath
         End If
     End Sub

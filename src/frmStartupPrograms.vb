@@ -45,8 +45,7 @@ Public Class frmStartupPrograms
         Try
             Dim dtStartupPrograms As New DataTable
             With dtStartupPrograms
-                Dim dcID, dcOrder, dcTitle, dcFileName, dcWorkingDirectory, dcArguments, dcShellCommand, dcWindowState, _
-                    dcRunDifferentUser, dcUserName, dcPassword, dcNotes As DataColumn
+                Dim dcID As DataColumn
                 dtStartupPrograms = New DataTable
                 dtStartupPrograms.TableName = "GTAStartupPrograms"
 
@@ -124,7 +123,7 @@ Public Class frmStartupPrograms
             Dim i As Integer
             For Each drStartupProgram In drRows
                 If My.Computer.FileSystem.FileExists(drStartupProgram("FileName")) Then
-                    Dim bRun As Boolean = False
+                    Dim bAlreadyRunning As Boolean = False
                     Dim pStartInfo As ProcessStartInfo = GetProcessStartInfo_FromProgramDataRow(drStartupProgram)
 
                     If Not pStartInfo Is Nothing Then
@@ -133,7 +132,7 @@ Public Class frmStartupPrograms
                             ' ProcessName. For example, "C:\Tools\helper.exe" matches any running
                             ' process named "helper", whatever its location.
                             If System.IO.Path.GetFileNameWithoutExtension(pStartInfo.FileName) = pProcessList(i).ProcessName Then
-                                bRun = True
+                                bAlreadyRunning = True
                                 Exit For
                             End If
                         Next
@@ -141,7 +140,7 @@ Public Class frmStartupPrograms
 
                     ' pStartInfo is Nothing when the row could not be converted. That row is
                     ' skipped and the loop goes on with the next one.
-                    If Not pStartInfo Is Nothing And bRun = False Then
+                    If Not pStartInfo Is Nothing And bAlreadyRunning = False Then
                         bWait = True
                         Process.Start(pStartInfo)
                     End If
@@ -156,10 +155,8 @@ Public Class frmStartupPrograms
     Public Sub Load_GTAStartup(ByRef dtStartupPrograms As DataTable)
         lstStartupPrograms.Items.Clear()
         Dim drStartupProgram As DataRow
-        Dim liProgram As ListViewItem
         For Each drStartupProgram In dtStartupPrograms.Select("", "Order ASC")
-            liProgram = DataRowToListItem(drStartupProgram)
-            lstStartupPrograms.Items.Add(liProgram)
+            lstStartupPrograms.Items.Add(DataRowToListItem(drStartupProgram))
         Next
     End Sub
     ''' <summary>
@@ -203,7 +200,7 @@ Public Class frmStartupPrograms
             Return False
         End Try
     End Function
-    Private Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStartupPrograms_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Cursor = Cursors.WaitCursor
             ' Called before any data loads, so Edit, Delete, Up and Down start disabled.
@@ -229,8 +226,7 @@ Public Class frmStartupPrograms
         With frmStartupProgram
             .Text = "Add Startup Program"
             .ClearForm()
-            Dim Result As System.Windows.Forms.DialogResult = .ShowDialog
-            If Result = Windows.Forms.DialogResult.OK Then
+            If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 Cursor = Cursors.WaitCursor
                 Dim drRowNew As DataRow = dtStartupPrograms.NewRow
                 drRowNew.Item("Title") = .txtTitle.Text
@@ -268,8 +264,7 @@ Public Class frmStartupPrograms
             If Not IsDBNull(drRow("Arguments")) Then .txtArguments.Text = drRow("Arguments")
             .cbShellExecute.Checked = drRow("ShellExecute")
             .cmbWindowState.SelectedIndex = drRow("WindowState")
-            Dim Result As System.Windows.Forms.DialogResult = .ShowDialog
-            If Result = Windows.Forms.DialogResult.OK Then
+            If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 Cursor = Cursors.WaitCursor
                 drRow.Item("Title") = .txtTitle.Text
                 drRow.Item("FileName") = .txtFileName.Text

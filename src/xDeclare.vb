@@ -58,12 +58,12 @@ Module xDeclare
         Dim dbOriginalDataSA As SA_OriginalData
         Dim dbOriginalDataIII As III_OriginalData
 
-        ' User's custom saved settings selected .cfg or .dat file
+        ' User's custom saved settings, kept in the edition's .veh file
         Dim dbSavedSettingsVC As VC_SavedData 'To show what has already been modified
         Dim dbSavedSettingsSA As SA_SavedData 'to apply custom settings
         Dim dbSavedSettingsIII As III_SavedData
 
-        ' GTA StartupPrograms found within gtasa.cfg ..
+        ' GTA startup programs, one table per game, kept in the edition's .gsm file
         Dim dbStartupPrograms As GTA_StartupData
 
         'Used to move data from one form to another (uses an object filed with data)
@@ -71,8 +71,8 @@ Module xDeclare
         Dim ClipBoardSA As SA_ClipBoard
         Dim ClipBoardIII As III_ClipBoard
         Dim fiHandlingFile As FileInfo ' GTA's default handling.cfg/.dat file
-        Dim fiSavedSettings As FileInfo ' .cfg/.dat file for user to save his/hers handling settings
-        Dim fiGTAStartupDatabase As FileInfo ' database of known startup programs within gtasa.cfg
+        Dim fiSavedSettings As FileInfo ' .veh file for user to save his/hers handling settings
+        Dim fiGTAStartupDatabase As FileInfo ' .gsm database of known startup programs
         ' Contains the file_path of the last saved or opened DataBase (recently opened item)
         Dim CurrentFile As String
         Dim dirGTA As String ' Installed folder location for GTA chosen game engine
@@ -90,7 +90,7 @@ Module xDeclare
         Dim dtImage As DataTable ' .cfg/.dat file info
         Dim dtAllVehicles As DataTable ' combined current database
     End Structure
-    ' Custom handling.cfg datatable 
+    ' User's saved settings datatable (.veh file)
     Structure VC_SavedData
         Dim dtVehicles As DataTable ' User selected custom handling data file
     End Structure

@@ -381,8 +381,8 @@ Module xLoad
             .Add("Mass", GetType(Double))
             ' San Andreas rows have TurnMass and DragMultiplier where III and VC have DimX, DimY
             ' and DimZ. They also split Flags into ModelFlags and HandlingFlags and add
-            ' EngineInertia, SuspensionHighSpdComDamp, SuspensionAntidiveMultiplier and
-            ' AnimationGroup. Code that reads columns by name must branch on edition.
+            ' EngineInertia, SuspensionHighSpdComDamp and AnimationGroup (SuspensionAntidiveMultiplier
+            ' they share with VC). Code that reads columns by name must branch on edition.
             .Add("TurnMass", GetType(Double))
             .Add("DragMultiplier", GetType(Double))
             .Add("MassX", GetType(Double))
@@ -563,13 +563,13 @@ Module xLoad
     End Sub
 
     ''' <summary>
-    ''' Any runtime error in this routine, including fiSavedSettings being Nothing, jumps to L0 and
+    ''' Any runtime error in this routine, including fiSavedSettings being Nothing, jumps to LoadFailed and
     ''' shows one generic message. When the file does not exist, the table is left as it is with no
     ''' message. When Verify_SavedSettings rejects the file, the table is not filled, and the next
     ''' Save_SavedSettings_ToFile overwrites that file with whatever the table then holds.
     ''' </summary>
     Public Sub Load_SavedSettings_FromFile()
-        On Error GoTo L0
+        On Error GoTo LoadFailed
         ' Only the table for the current edition is loaded. A Mode outside III, VC and SA loads
         ' nothing.
         Select Case xS.Mode
@@ -610,7 +610,7 @@ Module xLoad
         End Select
 
         Exit Sub
-L0:
+LoadFailed:
         MsgBox("An error occured while loading saved vehicle settings from file", MsgBoxStyle.Critical, "xLoad.Load_SavedSettings_FromFile")
         Exit Sub
     End Sub
